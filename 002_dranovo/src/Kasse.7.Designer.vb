@@ -1,0 +1,63 @@
+Partial Class Kasse
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents KAnfang As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MEnd As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KEnd As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MAnfang As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel21 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel27 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TGes As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KGes As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MGes As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TEin As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TAus As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KEin As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KAus As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MEin As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MAus As Infragistics.Win.Misc.UltraLabel
+
+    Friend WithEvents UltraMonthViewMulti1 As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti
+    Friend WithEvents _KasseAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+    Friend WithEvents UltraDockManager1 As Infragistics.Win.UltraWinDock.UltraDockManager
+    Friend WithEvents _KasseUnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _KasseUnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _KasseUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _KasseUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents cmdFix As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+    Friend WithEvents UltraExplorerBarContainerControl1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents UltraExplorerBarContainerControl2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents UltraExplorerBarContainerControl3 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents UltraExplorerBarContainerControl4 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel19 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel25 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel26 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraPanel2 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents UltraGrid2 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents cmdTemplate As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents DatumTemplate As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents _ClientArea_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraToolbarsManager2 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _ClientArea_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _ClientArea_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _ClientArea_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraFormattedLinkLabel1 As Infragistics.Win.FormattedLinkLabel.UltraFormattedLinkLabel
+    Friend WithEvents WindowDockingArea1 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents DockableWindow1 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents PanUserLogIn As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents LabelLogHelp As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdResetLogIn As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents DrabetroDateRangeEditor1 As drabetroDateRangeEditor
+    Friend WithEvents UltraPanel3 As Infragistics.Win.Misc.UltraPanel
+End Class

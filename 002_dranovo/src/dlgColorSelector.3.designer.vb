@@ -1,0 +1,4 @@
+Partial Class dlgColorSelector
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class drabetroColorPicker
+    Inherits System.Windows.Forms.UserControl
+
+End Class

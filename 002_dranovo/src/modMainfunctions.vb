@@ -1,0 +1,6 @@
+Partial Module modMainFunctions
+
+
+
+
+End Module
