@@ -643,7 +643,7 @@ Module CFG
         End Sub
 
         ''' <remarks>geben an welche Nummer von frmStartUp.DesignVs verwendet werden soll</remarks>
-        ReadOnly Property DesignValue() As Long
+        Property DesignValue() As Long
             Get
                 Try
                     Dim typeNumber As Integer = typConfiguration.DesignID
@@ -656,6 +656,14 @@ Module CFG
                     Return 11
                 End Try
             End Get
+            Set(ByVal value As Long)
+                Try
+                    Dim typeNumber As Long = typConfiguration.DesignID
+                    setRowConfig(typeNumber, value, CLng(activeUserID))
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Einstellungen")
+                End Try
+            End Set
         End Property
 
         ''' <summary>enthält die Default Kassenboxnummer</summary>
@@ -674,7 +682,7 @@ Module CFG
         End Property
 
         ''' <summary>wenn True beim Verlassen der Maske wird die letzte Eingabe als Speichern interpretiert</summary>
-        ReadOnly Property KasseSaveByEnterKey() As Boolean
+        Property KasseSaveByEnterKey() As Boolean
             Get
                 Try
                     Dim typeNumber As Long = typConfiguration.KasseEnterKey
@@ -690,9 +698,21 @@ Module CFG
                     Return False
                 End Try
             End Get
+            Set(ByVal value As Boolean)
+                Try
+                    Dim typeNumber As Long = typConfiguration.KasseEnterKey
+                    If value = True Then
+                        setRowConfig(typeNumber, -1L, CLng(activeUserID))
+                    Else
+                        setRowConfig(typeNumber, 0L, CLng(activeUserID))
+                    End If
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Einstellungen")
+                End Try
+            End Set
         End Property
 
-        ReadOnly Property DateRangeEditorNavigatorImage() As Long
+        Property DateRangeEditorNavigatorImage() As Long
             Get
                 Dim typeNumber As Long = typConfiguration.DateRangeEditorNavImage
                 Dim iDet As Long = 0
@@ -704,6 +724,14 @@ Module CFG
                     Return 0
                 End Try
             End Get
+            Set(ByVal value As Long)
+                Try
+                    Dim typeNumber As Long = typConfiguration.DateRangeEditorNavImage
+                    setRowConfig(typeNumber, value, CLng(activeUserID))
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Einstellungen")
+                End Try
+            End Set
         End Property
 
         Property DesignKasseSettings() As CFG.clsConfiguration.CashJournalUserParameter
@@ -758,7 +786,7 @@ Module CFG
 
         ''' <summary>Bezugsmonat bei Buchungsdatum im Format Monat/Jahr (MM-jjjj) oder Jahresdatum Jahr (jjjj)</summary>
         ''' <remarks>0 kein Bezug|1=MM-JJJJ|2=JJJJ</remarks>
-        ReadOnly Property AccountEditorFormat() As Long
+        Property AccountEditorFormat() As Long
             Get
                 Try
                     Dim typeNumber As Long = typConfiguration.AccountSelector
@@ -770,11 +798,19 @@ Module CFG
                     Return 0
                 End Try
             End Get
+            Set(ByVal value As Long)
+                Try
+                    Dim typeNumber As Long = typConfiguration.AccountSelector
+                    setRowConfig(typeNumber, value, CLng(activeUserID))
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Einstellungen")
+                End Try
+            End Set
         End Property
 
         ''' <summary>Bezugsmonat bei Buchungsdatum im Format Monat/Jahr (MM-jjjj) oder Jahresdatum Jahr (jjjj)</summary>
         ''' <remarks>0 kein Bezug|1=MM-JJJJ|2=JJJJ</remarks>
-        ReadOnly Property CostCenterEditorFormat() As Long
+        Property CostCenterEditorFormat() As Long
             Get
                 Try
                     Dim typeNumber As Long = typConfiguration.CostCenterSelector
@@ -786,6 +822,14 @@ Module CFG
                     Return 0
                 End Try
             End Get
+            Set(ByVal value As Long)
+                Try
+                    Dim typeNumber As Long = typConfiguration.CostCenterSelector
+                    setRowConfig(typeNumber, value, CLng(activeUserID))
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Einstellungen")
+                End Try
+            End Set
         End Property
 
         ReadOnly Property AccountGridDisplay() As TypeGridAccountDisplay

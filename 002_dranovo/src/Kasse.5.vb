@@ -260,6 +260,8 @@ Partial Public Class Kasse
             ElseIf e.Tool.Key = "popApplication" Then
                 ' The application popup always opens on its first tab.
                 UltraTabControlApp.PerformAction(Infragistics.Win.UltraWinTabControl.UltraTabControlAction.SelectFirstTab)
+            ElseIf e.Tool.Key = "UserLog" Then
+                ShowLogInCount()
             End If
         Catch ex As System.Exception
             msgDRABETRO(ex.Message)

@@ -181,7 +181,7 @@ Public Class StatisticOperator
             ' first such row is marked deleted, and because a DataView shows current rows by
             ' default, it drops out of TableDistinctCostCenter. Only the first match is deleted.
             With DataSet1.Tables("KS").Select("Nummer=''")
-                If .Length > 0 Then .Item(0).Delete()
+                If .Length > 0 Then .ElementAt(0).Delete()
             End With
         Catch ex As Exception
             msgDRABETRO(ex.Message)

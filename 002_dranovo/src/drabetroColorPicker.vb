@@ -43,7 +43,7 @@ Partial Public Class drabetroColorPicker
     End Property
 
 
-    Private Sub drabetroColorPicker_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drabetroColorPicker_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             ' Every child of PanelPalette must be an UltraPanel; any other control makes the cast

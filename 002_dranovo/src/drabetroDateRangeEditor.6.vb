@@ -15,8 +15,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class drabetroDateRangeEditor
     Inherits System.Windows.Forms.UserControl
 
-    <System.ComponentModel.Browsable(False)>
-    Public StatisticSequence As TypeStatisticSequence
 
 
     Partial Public Structure drabetroDateRange

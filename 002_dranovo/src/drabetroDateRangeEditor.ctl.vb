@@ -22,6 +22,12 @@ Partial Public Class drabetroDateRangeEditor
         Quarters3
         Quarters4
     End Enum
+    ''' <summary>
+    ''' Bild der Navigationsschaltflächen (Index in ImageNavLeft32/ImageNavRight32, CMDButtonNavImage)
+    ''' </summary>
+    Public Enum TypeNavButton
+        Pfeil = 0
+    End Enum
 
 #End Region
 
@@ -156,7 +162,7 @@ Partial Public Class drabetroDateRangeEditor
         ''' </summary>
         Private Function convertDatumAccess(ByVal Datum As Date) As String
             Try
-                Dim retval As String = Month(Datum) & "/" & Day(Datum) & "/" & Year(Datum)
+                Dim retval As String = Month(Datum) & "/" & DateAndTime.Day(Datum) & "/" & Year(Datum)
                 Return retval
             Catch ex As Exception
                 msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "SQL-Zeitraumkonvertierung")

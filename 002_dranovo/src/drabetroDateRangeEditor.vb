@@ -51,7 +51,5 @@ Partial Public Class drabetroDateRangeEditor
 
 
     ' Statistik Options
-    <System.ComponentModel.Browsable(False)> _
-    Public StatisticSequence As TypeStatisticSequence
 
 End Class

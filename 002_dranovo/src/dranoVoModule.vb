@@ -143,6 +143,11 @@ Public Class dranoVoModule
             Return False
         End Get
     End Property
+    Public ReadOnly Property EditionZalneTia() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
 
 #End Region
 

@@ -12,6 +12,25 @@ Module singleInstance
     ''' </summary>
     Private WithEvents sIApp As New SingleInstance.SingleInstanceApplication
 
+    ''' <summary>
+    ''' Anwendung, die nur einmal läuft: ein zweiter Start meldet sich über StartupNextInstance
+    ''' bei der ersten Instanz und endet.
+    ''' </summary>
+    Public Class SingleInstanceApplication
+        Inherits WindowsFormsApplicationBase
+
+        Public Sub New()
+            MyBase.New(AuthenticationMode.Windows)
+            Try
+                Me.IsSingleInstance = True
+                Me.EnableVisualStyles = True
+                Me.ShutdownStyle = ShutdownMode.AfterMainFormCloses
+            Catch ex As Exception
+                msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+            End Try
+        End Sub
+    End Class
+
 #End Region
 
 #Region " Custom Single Instance Handlers "

@@ -155,6 +155,12 @@ Public Enum typBestandsprüfung
     ''' <remarks></remarks>
     erzwingen
 
+    ''' <summary>
+    ''' Gleichbedeutend mit aus: keine Bestandsprüfung.
+    ''' </summary>
+    ''' <remarks></remarks>
+    keine = aus
+
 End Enum
 
 ''' <summary>

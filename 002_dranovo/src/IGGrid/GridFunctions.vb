@@ -22,7 +22,7 @@ Public Module GridFunctions
 
             With e.Override
                 .CellClickAction = CellClickAction.RowSelect
-                .SelectTypeRow = SelectType.Single
+                .SelectTypeRow = UltraWinGrid.SelectType.Single
                 .ColumnSizingArea = ColumnSizingArea.EntireColumn
                 .RowSelectors = DefaultableBoolean.True
                 .AllowColSizing = AllowColSizing.Free
