@@ -6,7 +6,7 @@ dotnet build dranovo.sln -v q -clp:ErrorsOnly -nologo
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all LANG=de_DE.UTF-8
 set +e
-xvfb-run -a mono "$runner" tests/dranovo.Tests/bin/Debug/dranovo.Tests.dll -noshadow 2>&1 | tee /tmp/dranovo-tests.log
+timeout 2400 xvfb-run -a mono "$runner" tests/dranovo.Tests/bin/Debug/dranovo.Tests.dll -noshadow 2>&1 | tee /tmp/dranovo-tests.log
 status=${PIPESTATUS[0]}
 set -e
 summary=$(grep -E "Total: [0-9]+" /tmp/dranovo-tests.log | tail -n 1)

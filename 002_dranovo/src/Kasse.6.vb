@@ -28,6 +28,7 @@ Partial Public Class Kasse
             BindAccountCombos()
             cdTemplates = New clsDataOperator
             cdTemplates.loadDaten("TemplateKasse", "", False)
+            BindTemplates()
             cdCashBox.LogInUser()
             LoadCashBoxList()
             ReadConnectionCaption()

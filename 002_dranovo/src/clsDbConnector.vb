@@ -412,7 +412,7 @@ Public Class clsDbConnector
             memstream.Position = 0
             ds.WriteXml(memstream, XmlWriteMode.WriteSchema)
             memstream.Position = 0
-            Dim b(memstream.Length) As Byte
+            Dim b(memstream.Length - 1) As Byte
             memstream.Read(b, 0, memstream.Length)
             memstream.Position = 0
             S = System.Text.Encoding.Default.GetString(b)
@@ -445,7 +445,7 @@ Public Class clsDbConnector
             memstream.Position = 0
             ds.WriteXml(memstream, XmlWriteMode.WriteSchema)
             memstream.Position = 0
-            Dim b(memstream.Length) As Byte
+            Dim b(memstream.Length - 1) As Byte
             memstream.Read(b, 0, memstream.Length)
             memstream.Position = 0
             Return b

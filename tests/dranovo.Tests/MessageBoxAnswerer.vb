@@ -4,6 +4,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Test helper: while it lives, every message box that the code under test opens on this thread
 ''' is read and closed with Answer, so that a test runs without a user and can check the message.
+''' Other dialogs of Windows Forms itself (file and printer dialogs) are cancelled.
 ''' </summary>
 Public NotInheritable Class MessageBoxAnswerer
     Implements IDisposable
@@ -22,6 +23,8 @@ Public NotInheritable Class MessageBoxAnswerer
                 Dim text = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Messages.Add(CStr(text?.GetValue(f)))
                 f.DialogResult = Answer
+            ElseIf f.Visible AndAlso f.Modal AndAlso f.GetType.Assembly Is GetType(Form).Assembly Then
+                f.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
