@@ -76,6 +76,8 @@ Partial Public Class Kasse
                         End If
                     End If
                 End With
+            ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
+                MaintainAccessDatabase()
             End If
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
@@ -130,6 +132,9 @@ Partial Public Class Kasse
     ''' </summary>
     Public Sub loadDaten()
         Try
+            ' The grid lets go of the table first: its row events would query the database while the
+            ' table is being filled.
+            UltraGrid1.DataSource = Nothing
             With DrabetroDateRangeEditor1.activeDateSpan
                 UltraGrid1.DataSource = cdCashBox.LoadTableCBX(.DatumVon, .DatumBis, DrabetroDateRangeEditor1.sqlZeitraum("Datum"))
             End With
@@ -169,7 +174,10 @@ Partial Public Class Kasse
                 ShowDayInfo(d)
             End If
             If Month Then
-                FillTotals(cdCashBox.getMonatsBestand, cdCashBox.getMonatsUmsatz, MAnfang, MEin, MAus, MGes, MEnd)
+                ' The period may be longer than a month: its closing balance is that of its last day.
+                Dim Bestand As String() = cdCashBox.getMonatsBestand
+                Bestand(1) = cdCashBox.getTagesBestand(DrabetroDateRangeEditor1.activeDateSpan.DatumBis)(1)
+                FillTotals(Bestand, cdCashBox.getMonatsUmsatz, MAnfang, MEin, MAus, MGes, MEnd)
             End If
             If CashBox Then
                 FillTotals(cdCashBox.getKasseBestand, cdCashBox.getKasseUmsatz, KAnfang, KEin, KAus, KGes, KEnd)
@@ -235,6 +243,7 @@ Partial Public Class Kasse
 
     Private Sub UltraGrid1_InitializeLayout(sender As Object, e As InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
         Try
+            If IsNothing(UltraGrid1.DataSource) Then Exit Sub
             IGGrid.GridFunctions.StandardGridLayout(e.Layout, AutoFitStyle.ExtendLastColumn, True)
             e.Layout.Override.SelectTypeRow = SelectType.Single
             For Each col As UltraGridColumn In e.Layout.Bands(0).Columns
@@ -362,6 +371,9 @@ Partial Public Class Kasse
                     If cdCashBox.checkBestand(DrabetroDateRangeEditor1.activeDateSpan.DatumVon) = DialogResult.OK Then
                         msgDRABETRO("Der Kassenbestand ist ab " & Format(DrabetroDateRangeEditor1.activeDateSpan.DatumVon, "d") & " an keinem Tag negativ.", MsgBoxStyle.OkOnly, "Bestandskontrolle")
                     End If
+                Case "DATEV"
+                    STG.ExportDatev = New dlgDATEV
+                    STG.ExportDatev.ShowDialog(Me)
                 Case "Einstellungen"
                     ShowConfiguration()
                 Case "dbCon"

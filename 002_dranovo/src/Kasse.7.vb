@@ -25,6 +25,7 @@ Partial Public Class Kasse
                 c.Visible = CFG.App.KasseUseTax
             Next
             DrabetroDateRangeEditor1.CMDButtonNavImage = CInt(CFG.User.DateRangeEditorNavigatorImage)
+            Buchungstext.Multiline = CFG.User.KasseSaveByEnterKey
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try

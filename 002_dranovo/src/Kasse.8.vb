@@ -34,7 +34,7 @@ Partial Public Class Kasse
         Try
             If e.KeyCode <> Keys.Enter Then Exit Sub
             If sender Is Buchungstext Then
-                If CFG.User.KasseSaveByEnterKey And Not e.Alt Then
+                If CFG.User.KasseSaveByEnterKey = e.Alt Then
                     e.SuppressKeyPress = True
                     AddBooking()
                 End If
@@ -179,7 +179,7 @@ Partial Public Class Kasse
     ''' </summary>
     Private Sub cmdOK_Click(sender As Object, e As System.EventArgs) Handles cmdOK.Click
         Try
-            Dim row As DataRow = CType(UltraGrid1.ActiveRow.ListObject, DataRowView).Row
+            Dim row As DataRow = cdCashBox.DataSet1.Tables(cdCashBox.SelectedCashBoxTableName).Select("Beleg=" & CLng(UltraGrid1.ActiveRow.Cells("Beleg").Value).ToString)(0)
             Dim d As Date = CDate(EditDatum.Value).Date
             Dim ein As Double = ValueDouble(EditEinnahme.Value), aus As Double = ValueDouble(EditAusgabe.Value)
             Dim less As Double = (ValueDouble(row("Einnahme")) - ein) + (aus - ValueDouble(row("Ausgabe")))

@@ -141,15 +141,15 @@ Partial Public Class Kasse
     ''' <summary>Enter takes the template of the chosen match code into the new-booking pane.</summary>
     Private Sub ComboMatchTMPLB_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboMatchTMPLB.KeyDown
         Try
-            If e.KeyCode <> Keys.Enter OrElse IsNothing(ComboMatchTMPLB.SelectedRow) Then Exit Sub
-            With ComboMatchTMPLB.SelectedRow
-                Buchungstext.Text = .Cells("Buchungstext").Text
-                Einnahme.Value = ValueDouble(.Cells("Einnahme").Value)
-                Ausgabe.Value = ValueDouble(.Cells("Ausgabe").Value)
-                MWST.Value = ValueDouble(.Cells("MWST").Value)
-                SK.Value = .Cells("Konto").Value
-                CostCenter.Value = .Cells("KS").Value
-            End With
+            If e.KeyCode <> Keys.Enter Then Exit Sub
+            Dim found As DataRow() = TemplateTable.Select("mcode='" & ComboMatchTMPLB.Text.Replace("'", "''") & "'")
+            If found.Length = 0 Then Exit Sub
+            Buchungstext.Text = found(0)("Buchungstext").ToString
+            Einnahme.Value = ValueDouble(found(0)("Einnahme"))
+            Ausgabe.Value = ValueDouble(found(0)("Ausgabe"))
+            MWST.Value = ValueDouble(found(0)("MWST"))
+            SK.Value = found(0)("Konto")
+            CostCenter.Value = found(0)("KS")
             e.SuppressKeyPress = True
             Buchungstext.Focus()
         Catch ex As Exception

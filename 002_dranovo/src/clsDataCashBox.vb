@@ -147,6 +147,7 @@ Public Class clsDataCashBox
             'Configuration
             loadDaten("stmconf", "", False)
             Tables.Configuration = New clsTableWrapper(DataSet1.Tables("stmconf"))
+            CFG.App.TBL = Tables.Configuration.Table
 
             'Account
             loadDaten("StmKasseSK", "", False)

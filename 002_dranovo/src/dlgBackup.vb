@@ -70,6 +70,38 @@ Public Class dlgBackup
     End Sub
 
     ''' <summary>
+    ''' For an Access database: shows the "backupacces" page; once the dialog is shown the database
+    ''' file is maintained (AccessDatabaseCompacter: compacted copy as .bak) and the dialog closes.
+    ''' </summary>
+    Public Sub Initialize_MSACCESS()
+        Try
+            Me.Text = "Datenbank - Wartung: " & CFG.Client.MainDB.DatabaseDirectory
+            UltraTabControl1.Tabs("backupacces").Selected = True
+            MaintainAccess = True
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    Private MaintainAccess As Boolean = False
+
+    Private Sub dlgBackup_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        Try
+            If Not MaintainAccess Then Exit Sub
+            Me.Refresh()
+            Dim compacter As New AccessDatabaseCompacter
+            If compacter.WartungMSAccess(CFG.Client.MainDB.DatabaseDirectory, CFG.Client.MainDB.UseAce12) Then
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+            Else
+                msgDRABETRO("Die Datenbank - Wartung war nicht erfolgreich. " & compacter.errtext, MsgBoxStyle.Exclamation)
+                Me.Close()
+            End If
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Returns True only when the path is not blank and the folder exists. A blank path hides both
     ''' icons, a missing folder shows the NO icon, and on an exception the message is shown and
     ''' False is returned. The file name label shows the last write time only when

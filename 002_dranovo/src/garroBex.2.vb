@@ -205,4 +205,120 @@ Partial Public Class garroBex
         End Try
 
     End Sub
+
+    Private Sub checkCompany_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkCompany.CheckedChanged
+        Try
+            ' Page 0 asks for the company and its addition, page 1 for the person's first name.
+            ' SecondName and this box are shared by both pages. The designer ticks the box before
+            ' it adds the pages.
+            If Me.UltraTabControl1.Tabs.Count = 2 Then
+                Me.UltraTabControl1.Tabs(If(Me.checkCompany.Checked, 0, 1)).Selected = True
+            End If
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        Try
+            If Not CheckCustomerInput() Then Exit Sub
+            CustomerLC = System.Text.Encoding.UTF8.GetBytes(CustomerDataText())
+            IsValidCustomerData = True
+            ' The internet activation (value 0) sends the data to the activation server. No server
+            ' can be reached from here, so the user is told; the customer data are kept all the same.
+            If Me.UltraOptionFTP.Value = 0 Then
+                LabelConnect.Text = "Keine Verbindung zum Aktivierungsserver"
+                LabelConnect.Visible = True
+                msgDRABETRO("Der Aktivierungsserver ist nicht erreichbar. Ihre Kundendaten wurden übernommen." & vbNewLine _
+                            & "Bitte aktivieren Sie das Programm mit einer Aktivierungs- und Freigabedatei.", MsgBoxStyle.Exclamation, "Internetaktivierung")
+            End If
+            CloseDialog(System.Windows.Forms.DialogResult.OK)
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub cmdLcFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLcFile.Click
+        Try
+            Dim FD As New GardeNia.DRABETROFileDialogManager
+            If Me.UltraOptionLcFile.Value = 0 Then
+                ' Activation file for this installation: named after the customer, the extension is
+                ' added; it holds the customer data with the application and version.
+                If lcName.Text.Trim.Length < 4 Then
+                    msgDRABETRO("Bitte geben Sie eine Bezeichnung mit mindestens 4 Zeichen ein.", MsgBoxStyle.Exclamation, "Aktivierungsdatei")
+                    Exit Sub
+                End If
+                FD.FileName = lcName.Text.Trim & ".sdsaf"
+                If FD.showSaveFileDialog(Me, New GardeNia.CustomFileType("Aktivierungsdatei", ".sdsaf")) = System.Windows.Forms.DialogResult.OK Then
+                    IO.File.WriteAllBytes(FD.FileName, System.Text.Encoding.UTF8.GetBytes("Name=" & lcName.Text.Trim & vbLf & CustomerDataText() _
+                        & "Application=" & CInt(Me.ApplicationType) & vbLf & "Version=" & Application.ProductVersion & vbLf))
+                    msgDRABETRO("Die Aktivierungsdatei wurde gespeichert:" & vbNewLine & FD.FileName & vbNewLine _
+                                & "Senden Sie diese Datei per E-Mail oder Datenträger ein und lesen Sie den Lizenzschlüssel, den Sie erhalten, hier ein.", MsgBoxStyle.Information, "Aktivierungsdatei")
+                End If
+            Else
+                ' The licence key file goes to the caller as it is; the licence provider checks it.
+                If FD.showOpenFileDialog(Me, New GardeNia.CustomFileType("Lizenzschlüssel", ".sdslc"), New GardeNia.CustomFileType("Alle Dateien", ".*")) = System.Windows.Forms.DialogResult.OK Then
+                    ApplicationLC = IO.File.ReadAllBytes(FD.FileName)
+                    CloseDialog(System.Windows.Forms.DialogResult.OK)
+                End If
+            End If
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click, cmdBildClose.Click
+        Try
+            ' "Abbrechen" and "Weiter ohne Aktivierung" leave without data, so the caller stores
+            ' nothing.
+            CloseDialog(System.Windows.Forms.DialogResult.Cancel)
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub CloseDialog(ByVal Result As DialogResult)
+        Res = Result
+        Me.DialogResult = Result
+    End Sub
+
+    ''' <summary>
+    ''' Name, street, postcode and town are needed, the phone only for the sign-up (operation 0),
+    ''' and the password has at least 8 characters. What is missing is shown, and False returned.
+    ''' </summary>
+    Private Function CheckCustomerInput() As Boolean
+        Try
+            Dim Missing As New List(Of String)
+            If SecondName.Text.Trim = "" Then Missing.Add(If(checkCompany.Checked, "Firma", "Nachname"))
+            If Not checkCompany.Checked AndAlso FirtsName.Text.Trim = "" Then Missing.Add("Vorname")
+            If Street.Text.Trim = "" Then Missing.Add("Strasse")
+            If PLZ.Text.Trim = "" OrElse Town.Text.Trim = "" Then Missing.Add("PLZ, Ort")
+            If UltraOptionOperation.Value = 0 AndAlso Phone.Text.Trim = "" Then Missing.Add("Telefon")
+            If PWD.Text.Length < 8 Then Missing.Add("Passwort (mindestens 8 Zeichen)")
+            If Missing.Count > 0 Then
+                msgDRABETRO("Bitte ergänzen Sie: " & String.Join(", ", Missing), MsgBoxStyle.Exclamation, "Kundendaten")
+                Return False
+            End If
+            Return True
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The address as the licence provider reads it back (LCProvider.ReadCustomer): one Name=Value
+    ''' line a field, a line break in a value as \n and a backslash as \\. For a company, FirstName
+    ''' holds the company addition, as the constructor reads it.
+    ''' </summary>
+    Private Function CustomerDataText() As String
+        Dim Fields(,) As String = {{"keyCompany", checkCompany.Checked.ToString}, {"SecondName", SecondName.Text},
+                                   {"FirstName", If(checkCompany.Checked, CompanyAdditional.Text, FirtsName.Text)}, {"Street", Street.Text},
+                                   {"PLZ", PLZ.Text}, {"Town", Town.Text}, {"Phone", Phone.Text}, {"Mail", Mail.Text}}
+        Dim sb As New System.Text.StringBuilder
+        For i As Integer = 0 To Fields.GetUpperBound(0)
+            sb.Append(Fields(i, 0) & "=" & Fields(i, 1).Replace("\", "\\").Replace(vbCrLf, "\n").Replace(vbLf, "\n") & vbLf)
+        Next
+        Return sb.ToString
+    End Function
 End Class

@@ -50,27 +50,52 @@ Partial Module modMainFunctions
     End Function
 
     ''' <summary>
-    ''' Öffnet die Hilfe (Kassenbuch.sdshlp im Datenverzeichnis), unter Windows auf Wunsch beim
-    ''' Thema Topic, sonst mit dem Programm, das das System der Datei zuordnet.
+    ''' Öffnet die Hilfe (Kassenbuch.sdshlp im Datenverzeichnis, sonst die des Programms), eine
+    ''' HTML-Seite, beim Thema Topic (ihr Anker "#Topic"), mit dem Betrachter des Systems: unter
+    ''' Windows über Help, sonst über xdg-open, auf das das Programm nicht wartet.
     ''' </summary>
     Public Sub ShowMyHelp(Optional ByVal Topic As Integer = 0)
         Try
             Dim helpFile As String = STG.DirectoryApplicationData() & "Kassenbuch.sdshlp"
+            If Not IO.File.Exists(helpFile) Then helpFile = IO.Path.Combine(STG.directoryApplication(), "Kassenbuch.sdshlp")
             If Not IO.File.Exists(helpFile) Then
                 msgDRABETRO("Die Hilfedatei " & helpFile & " wurde nicht gefunden.", MsgBoxStyle.Exclamation, "Hilfe")
             ElseIf Environment.OSVersion.Platform = PlatformID.Win32NT Then
                 If Topic > 0 Then
-                    Help.ShowHelp(Nothing, helpFile, HelpNavigator.TopicId, Topic.ToString)
+                    Help.ShowHelp(Nothing, helpFile, HelpNavigator.Topic, Topic.ToString)
                 Else
                     Help.ShowHelp(Nothing, helpFile)
                 End If
             Else
-                Process.Start(New ProcessStartInfo(helpFile) With {.UseShellExecute = True})
+                Dim page As String = New Uri(IO.Path.GetFullPath(helpFile.Replace("\"c, "/"c))).AbsoluteUri & If(Topic > 0, "#" & Topic.ToString, "")
+                Process.Start(New ProcessStartInfo("xdg-open", """" & page & """") With {.UseShellExecute = False})
             End If
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Hilfe")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' F1 unter Mono: dort wird aus der Taste kein HelpRequested (Windows meldet sie als WM_HELP).
+    ''' Der Filter löst HelpRequested des Fensters aus, in dem F1 gedrückt wurde.
+    ''' </summary>
+    Public Class HelpKeyFilter
+        Implements IMessageFilter
+
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Try
+                If m.Msg <> &H100 OrElse CInt(m.WParam.ToInt64 And &HFFFF) <> Keys.F1 Then Return False
+                Dim ctl As Control = Control.FromChildHandle(m.HWnd)
+                Dim frm As Form = If(TypeOf ctl Is Form, CType(ctl, Form), ctl?.FindForm)
+                If frm Is Nothing Then Return False
+                GetType(Control).GetMethod("OnHelpRequested", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {New HelpEventArgs(Control.MousePosition)})
+                Return True
+            Catch ex As Exception
+                msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Hilfe")
+                Return False
+            End Try
+        End Function
+    End Class
 
     ''' <summary>
     ''' Schreibt eine Tabelle als XML-Datei, mit WithSchema = True samt Schema.

@@ -79,7 +79,7 @@ Namespace TXTextControl
                 End If
                 XmlToPart(px, part)
             Next
-            ContentChanged(False)
+            ContentLoaded()
         End Sub
 
         ''' <summary>Saves the main text to a file (formats: see the top of this file).</summary>
@@ -221,7 +221,7 @@ Namespace TXTextControl
         Private Sub LoadText(s As String)
             ResetContents()
             If s.TrimStart().StartsWith("{\rtf") Then Body.SetContent(s, Nothing) Else Body.SetContent(Nothing, s)
-            ContentChanged(False)
+            ContentLoaded()
         End Sub
 
         ''' <summary>The paragraphs of a .docx (word/document.xml), one per line, table cells separated by TAB.</summary>

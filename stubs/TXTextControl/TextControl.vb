@@ -99,6 +99,13 @@ Namespace TXTextControl
         End Sub
 
         Private Sub RaiseChangedLater()
+            If Not ChangedPending Then Return
+            ChangedPending = False
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>A loaded document raises Changed at once, so that a flag the caller resets after Load stays reset.</summary>
+        Friend Sub ContentLoaded()
             ChangedPending = False
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub

@@ -11,6 +11,8 @@ Public NotInheritable Class MessageBoxAnswerer
 
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>Typed into the next file dialog, which is then confirmed; Nothing cancels file dialogs.</summary>
+    Public FileName As String
     Private WithEvents Watch As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub New(Optional answer As DialogResult = DialogResult.OK)
@@ -23,11 +25,54 @@ Public NotInheritable Class MessageBoxAnswerer
                 Dim text = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Messages.Add(CStr(text?.GetValue(f)))
                 f.DialogResult = Answer
-            ElseIf f.Visible AndAlso f.Modal AndAlso f.GetType.Assembly Is GetType(Form).Assembly Then
+            ElseIf f.Visible AndAlso f.Modal AndAlso TypeOf f Is dranovo.dlgBackup Then
+                ' The backup reminder when the main window closes.
                 f.DialogResult = DialogResult.Cancel
+            ElseIf f.Visible AndAlso f.Modal AndAlso IsSystemDialog(f) Then
+                Dim nameBox As ComboBox = AllControls(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                If FileName IsNot Nothing AndAlso nameBox IsNot Nothing Then
+                    nameBox.Text = FileName
+                    FileName = Nothing
+                    Dim confirm As Button = AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open")
+                    f.BeginInvoke(New Action(AddressOf confirm.PerformClick))
+                Else
+                    f.DialogResult = DialogResult.Cancel
+                End If
             End If
         Next
     End Sub
+
+    ''' <summary>A dialog of Windows Forms itself (message box, file or printer dialog), not a window of the program.</summary>
+    Public Shared Function IsSystemDialog(ByVal f As Form) As Boolean
+        Return f.GetType.Assembly Is GetType(Form).Assembly AndAlso f.GetType IsNot GetType(Form)
+    End Function
+
+    Public Shared Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) New Control() {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Clicks a button as the user does, also one that cannot take the focus.</summary>
+    Public Shared Sub Click(ByVal button As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Presses a key in a control, as the user does when it has the focus.</summary>
+    Public Shared Sub PressKey(ByVal target As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {New KeyEventArgs(key)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the toolbar or menu item of a tool, found by the tool's key, as a user does.</summary>
+    Public Shared Sub ClickTool(ByVal owner As Control, ByVal key As String)
+        Dim items = AllControls(owner).OfType(Of ToolStrip).SelectMany(Function(t) AllItems(t.Items))
+        items.First(Function(i) i.Name = key AndAlso Not TypeOf i Is ToolStripDropDownItem OrElse i.Name = key AndAlso CType(i, ToolStripDropDownItem).DropDownItems.Count = 0).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function AllItems(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return items.Cast(Of ToolStripItem).SelectMany(Function(i) New ToolStripItem() {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, AllItems(CType(i, ToolStripDropDownItem).DropDownItems), New ToolStripItem() {})))
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Watch.Dispose()
