@@ -82,7 +82,7 @@ Public Class CashJournalTests
                 .gotoDateRange(#2/1/2026#)
                 Assert.Equal(1, main.UltraGrid1.Rows.Count)
                 Assert.Equal({"105,00", "0,00", "30,00", "-30,00", "75,00"}, Totals(main.MAnfang, main.MEin, main.MAus, main.MGes, main.MEnd))
-                Assert.Equal({"5,00", "155,00", "30,00", "130,00", "125,00"}, Totals(main.KAnfang, main.KEin, main.KAus, main.KGes, main.KEnd))
+                Assert.Equal({"0,00", "155,00", "30,00", "125,00", "125,00"}, Totals(main.KAnfang, main.KEin, main.KAus, main.KGes, main.KEnd))
 
                 .DateRangeType = drabetroDateRangeEditor.TypeDateRange.Quartal
                 .gotoDateRange(#3/1/2026#)
@@ -130,11 +130,14 @@ Public Class CashJournalTests
             ProgramDatabase.Book(Today, 1, 0)
             Dim main As Kasse = OpenMain()
             Dim konto = main.UltraGrid1.DisplayLayout.Bands(0).Columns("Konto")
-            Dim shown As Boolean = Not konto.Hidden
+            Dim tool = CType(main.UltraToolbarsManager1.Tools("Konto"), Infragistics.Win.UltraWinToolbars.StateButtonTool)
+            Dim checkedBefore As Boolean = tool.Checked
             MessageBoxAnswerer.ClickTool(main, "Konto")
-            Assert.Equal(shown, konto.Hidden)
+            Assert.NotEqual(checkedBefore, tool.Checked)
+            Assert.Equal(Not tool.Checked, konto.Hidden)
             MessageBoxAnswerer.ClickTool(main, "Konto")
-            Assert.Equal(shown, Not konto.Hidden)
+            Assert.Equal(checkedBefore, tool.Checked)
+            Assert.Equal(Not tool.Checked, konto.Hidden)
             main.Close()
         End Using
     End Sub

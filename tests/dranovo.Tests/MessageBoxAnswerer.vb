@@ -13,6 +13,8 @@ Public NotInheritable Class MessageBoxAnswerer
     Public Answer As DialogResult = DialogResult.OK
     ''' <summary>Typed into the next file dialog, which is then confirmed; Nothing cancels file dialogs.</summary>
     Public FileName As String
+    ''' <summary>Cancels the backup dialog (the reminder when the main window closes).</summary>
+    Public CancelBackupReminder As Boolean = True
     Private WithEvents Watch As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub New(Optional answer As DialogResult = DialogResult.OK)
@@ -25,7 +27,7 @@ Public NotInheritable Class MessageBoxAnswerer
                 Dim text = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Messages.Add(CStr(text?.GetValue(f)))
                 f.DialogResult = Answer
-            ElseIf f.Visible AndAlso f.Modal AndAlso TypeOf f Is dranovo.dlgBackup Then
+            ElseIf f.Visible AndAlso f.Modal AndAlso CancelBackupReminder AndAlso TypeOf f Is dranovo.dlgBackup Then
                 ' The backup reminder when the main window closes.
                 f.DialogResult = DialogResult.Cancel
             ElseIf f.Visible AndAlso f.Modal AndAlso IsSystemDialog(f) Then

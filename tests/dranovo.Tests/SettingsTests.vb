@@ -216,6 +216,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub BackupAndRestoreOnTheServerKeepTheReminderSettings()
         Using db As New ProgramDatabase
+            db.Answerer.CancelBackupReminder = False
             ProgramDatabase.Book(Today, 10, 0)
             Dim dir As String = Path.Combine(db.DataDirectory, "Sicherung")
             Directory.CreateDirectory(dir)
