@@ -120,14 +120,22 @@ Partial Public Class Kasse
     Private Sub CopyBooking()
         Dim act As New IGGrid.GridActiveEditRow(UltraGrid1)
         If Not act.checkRow("Es ist keine Buchung aktiviert.") Then Exit Sub
-        With UltraGrid1.ActiveRow
-            Buchungstext.Text = .Cells("Buchungstext").Text
-            Einnahme.Value = ValueDouble(.Cells("Einnahme").Value)
-            Ausgabe.Value = ValueDouble(.Cells("Ausgabe").Value)
-            MWST.Value = ValueDouble(.Cells("MWST").Value)
-            SK.Value = .Cells("Konto").Value
-            CostCenter.Value = .Cells("KS").Value
-        End With
+        FillInput(ActiveBooking())
+    End Sub
+
+    ''' <summary>The stored row of the grid's active booking.</summary>
+    Private Function ActiveBooking() As DataRow
+        Return cdCashBox.DataSet1.Tables(cdCashBox.SelectedCashBoxTableName).Select("Beleg=" & CLng(UltraGrid1.ActiveRow.Cells("Beleg").Value).ToString)(0)
+    End Function
+
+    ''' <summary>Puts a booking or a booking template into the new-booking pane.</summary>
+    Private Sub FillInput(ByVal row As DataRow)
+        Buchungstext.Text = row("Buchungstext").ToString
+        Einnahme.Value = ValueDouble(row("Einnahme"))
+        Ausgabe.Value = ValueDouble(row("Ausgabe"))
+        MWST.Value = ValueDouble(row("MWST"))
+        SK.Value = row("Konto")
+        CostCenter.Value = row("KS")
         Buchungstext.Focus()
     End Sub
 
@@ -179,7 +187,7 @@ Partial Public Class Kasse
     ''' </summary>
     Private Sub cmdOK_Click(sender As Object, e As System.EventArgs) Handles cmdOK.Click
         Try
-            Dim row As DataRow = cdCashBox.DataSet1.Tables(cdCashBox.SelectedCashBoxTableName).Select("Beleg=" & CLng(UltraGrid1.ActiveRow.Cells("Beleg").Value).ToString)(0)
+            Dim row As DataRow = ActiveBooking()
             Dim d As Date = CDate(EditDatum.Value).Date
             Dim ein As Double = ValueDouble(EditEinnahme.Value), aus As Double = ValueDouble(EditAusgabe.Value)
             Dim less As Double = (ValueDouble(row("Einnahme")) - ein) + (aus - ValueDouble(row("Ausgabe")))

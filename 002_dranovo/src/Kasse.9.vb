@@ -144,14 +144,8 @@ Partial Public Class Kasse
             If e.KeyCode <> Keys.Enter Then Exit Sub
             Dim found As DataRow() = TemplateTable.Select("mcode='" & ComboMatchTMPLB.Text.Replace("'", "''") & "'")
             If found.Length = 0 Then Exit Sub
-            Buchungstext.Text = found(0)("Buchungstext").ToString
-            Einnahme.Value = ValueDouble(found(0)("Einnahme"))
-            Ausgabe.Value = ValueDouble(found(0)("Ausgabe"))
-            MWST.Value = ValueDouble(found(0)("MWST"))
-            SK.Value = found(0)("Konto")
-            CostCenter.Value = found(0)("KS")
             e.SuppressKeyPress = True
-            Buchungstext.Focus()
+            FillInput(found(0))
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
