@@ -66,6 +66,8 @@ Module CFG
         MainGridZeroHidden = 23
         ''' <summary>Binary Daten enthalten Benutzereinstellungen des letzten Textbearbeitungsprogrammes</summary>
         TextEditor = 27
+        ''' <summary>Benutzer Konfiguration: binary enthält clsConfiguration.clsFormParameter des Stammdatenfensters</summary>
+        MasterDataDesign = 30
     End Enum
 #End Region
 
@@ -753,6 +755,27 @@ Module CFG
                 Try
                     Dim typeNumber As Integer = typConfiguration.KasseDesign
                     setRowConfig(typeNumber, value.ToByte, CLng(activeUserID))
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.Exclamation, "Einstellungen")
+                End Try
+            End Set
+        End Property
+
+        ''' <summary>Benutzer Konfiguration des Stammdatenfensters: Fenstergröße und Tabellenlayout je Stammdatentabelle</summary>
+        Property MasterDataSettings() As CFG.clsConfiguration.clsFormParameter
+            Get
+                Try
+                    Dim ParameterByte As Object = getConfigBinary(typConfiguration.MasterDataDesign, CLng(activeUserID))
+                    If IsNothing(ParameterByte) Then Return New CFG.clsConfiguration.clsFormParameter
+                    Return New CFG.clsConfiguration.clsFormParameter(DirectCast(ParameterByte, Byte()))
+                Catch ex As Exception
+                    msgDRABETRO(ex.Message, MsgBoxStyle.Exclamation, "Einstellungen")
+                    Return New CFG.clsConfiguration.clsFormParameter
+                End Try
+            End Get
+            Set(ByVal value As CFG.clsConfiguration.clsFormParameter)
+                Try
+                    setRowConfig(typConfiguration.MasterDataDesign, value.ToByte, CLng(activeUserID))
                 Catch ex As Exception
                     msgDRABETRO(ex.Message, MsgBoxStyle.Exclamation, "Einstellungen")
                 End Try

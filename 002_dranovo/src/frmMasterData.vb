@@ -7,6 +7,8 @@ Public Class frmMasterData
 
     Private MasterKey As String = String.Empty
     Private Wrapper As clsTableWrapper
+    ''' <summary>Fenstergröße und Tabellenlayout je Schlüssel aus den Benutzereinstellungen.</summary>
+    Private Settings As CFG.clsConfiguration.clsFormParameter = CFG.User.MasterDataSettings
 
     Public Sub New()
 
@@ -27,6 +29,32 @@ Public Class frmMasterData
         End Try
     End Sub
 
+    Private Sub frmMasterData_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            If Settings.FormSize.Width > 0 Then Me.Size = Settings.FormSize
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub frmMasterData_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        KeepLayout()
+    End Sub
+
+    ''' <summary>Merkt das Tabellenlayout des angezeigten Schlüssels und die Fenstergröße in den Benutzereinstellungen.</summary>
+    Private Sub KeepLayout()
+        Try
+            If MasterKey = String.Empty Then Exit Sub
+            Dim buffer As New IGGrid.GridLayoutBuffer
+            buffer.saveBuffer(UltraGrid1.DisplayLayout)
+            Settings.SetGridLayout(MasterKey, buffer.BufferToByte)
+            If Me.WindowState = FormWindowState.Normal Then Settings.FormSize = Me.Size
+            CFG.User.MasterDataSettings = Settings
+        Catch ex As Exception
+            msgDRABETRO(ex.Message)
+        End Try
+    End Sub
+
     Private Sub frmMasterData_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Try
             STG.MasterData = Nothing
@@ -42,6 +70,7 @@ Public Class frmMasterData
     Public Sub ShowMasterData(ByVal Key As String)
         Try
             UltraGrid1.UpdateData()
+            KeepLayout()
             MasterKey = Key
             With STG.cdCashBox.Tables
                 Select Case Key
@@ -113,6 +142,10 @@ Public Class frmMasterData
             If MasterKey = "TMPLB" Then
                 e.Layout.Bands(0).Columns("Konto").EditorComponent = drabetroEditorCombos.GetEditorCombo.SachKonten()
                 e.Layout.Bands(0).Columns("KS").EditorComponent = drabetroEditorCombos.GetEditorCombo.CostCenter()
+            End If
+            If Settings.HasGridLayout(MasterKey) Then
+                Dim buffer As New IGGrid.GridLayoutBuffer
+                buffer.loadExternBufferToGrid(e.Layout, New IO.MemoryStream(Settings.GetGridLayout(MasterKey)))
             End If
         Catch ex As Exception
             msgDRABETRO(ex.Message)

@@ -446,7 +446,7 @@ Public Class frmTextEditor
             If tpType = PrintOut.TypeTemplate.BookingVoucher Then
                 Me.TemplateAddTextFieldCommand("Steuersatz", "TaxP")
                 Me.TemplateAddTextFieldCommand("Steueranteil", "Tax")
-                Me.TemplateAddTextFieldCommand("Betrag", "Betrag")
+                Me.TemplateAddTextFieldCommand("Betrag", "Listing")
                 Me.TemplateAddTextFieldCommand("Belegnummer", "ID")
                 Me.TemplateAddTextFieldCommand("Belegdatum", "Datum")
 

@@ -143,7 +143,7 @@ Partial Module modMainFunctions
                 Case "Head" : content = "Art des Ausdrucks: Einnahme, Ausgabe, Monatsumsätze, Tagesumsätze"
                 Case "TaxP" : content = "Steuersatz der Buchung"
                 Case "Tax" : content = "Steueranteil der Buchung"
-                Case "Betrag", "Listing" : content = "Betrag der Buchung"
+                Case "Listing" : content = "Betrag der Buchung"
                 Case "ID" : content = "Belegnummer"
                 Case "Datum" : content = "Belegdatum"
                 Case "Saldo" : content = "Saldo der Umsätze im Zeitraum"

@@ -4,18 +4,6 @@ Imports dranovo
 ''' <summary>The DATEV export (tool "DATEV", dlgDATEV) on the stand-in SQL Server.</summary>
 Public Class DatevTests
 
-    ''' <summary>Runs Fill on the next visible modal dialog of type T on this thread.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal Fill As Action(Of T))
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
-                                If f Is Nothing Then Exit Sub
-                                tm.Dispose()
-                                Fill(f)
-                            End Sub
-        tm.Start()
-    End Sub
-
     Private Shared Sub Settings(ByVal Berater As String)
         CFG.App.DatevExportSettings = New DatevExportParameter With {.BeraterNummer = Berater, .MandantenNummer = "12345", .StammKonto = "1000"}
     End Sub
@@ -50,9 +38,9 @@ Public Class DatevTests
 
             STG.MainForm = New Kasse
             STG.MainForm.Show()
-            OnDialog(Of dlgDATEV)(Sub(dl)
+            MessageBoxAnswerer.OnDialog(Of dlgDATEV)(Sub(dl)
                                       dl.DrabetroDateRangeEditor1.gotoDateRange(#3/31/2026#)
-                                      OnDialog(Of dlgDatevInitialValue)(Sub(iv) iv.cmdOK.PerformClick())
+                                      MessageBoxAnswerer.OnDialog(Of dlgDatevInitialValue)(Sub(iv) iv.cmdOK.PerformClick())
                                       dl.cmdOK.PerformClick()
                                       dl.cmdCancel.PerformClick()
                                   End Sub)

@@ -44,6 +44,18 @@ Public NotInheritable Class MessageBoxAnswerer
         Next
     End Sub
 
+    ''' <summary>Runs Fill on the next visible modal dialog of type T on this thread.</summary>
+    Public Shared Sub OnDialog(Of T As Form)(ByVal Fill As Action(Of T))
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                If f Is Nothing Then Exit Sub
+                                tm.Dispose()
+                                Fill(f)
+                            End Sub
+        tm.Start()
+    End Sub
+
     ''' <summary>A dialog of Windows Forms itself (message box, file or printer dialog), not a window of the program.</summary>
     Public Shared Function IsSystemDialog(ByVal f As Form) As Boolean
         Return f.GetType.Assembly Is GetType(Form).Assembly AndAlso f.GetType IsNot GetType(Form)
