@@ -1,6 +1,7 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid.ExcelExport (stubs/Infragistics): writes what a grid shows - the visible
 ' columns in their order with their captions, the rows that pass the filter, values as numbers, dates or texts - into
-' a worksheet of an Infragistics.Documents.Excel workbook (NPOI underneath).
+' a worksheet of an Infragistics.Documents.Excel workbook (NPOI underneath), with a caption row above each group of a
+' grouped grid.
 Imports Infragistics.Documents.Excel
 
 Namespace Infragistics.Win.UltraWinGrid.ExcelExport
@@ -32,8 +33,12 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 worksheet.Rows(0).Cells(j).Value = cols(j).Header.Caption
                 worksheet.SetColumnWidthPixels(j, If(cols(j).Width > 0, cols(j).Width, 100))
             Next
-            Dim i As Integer = 1
+            Dim groups As Dictionary(Of Integer, String) = grid.GroupCaptions()
+            Dim i As Integer = 1, n As Integer = 0
             For Each r As UltraGridRow In grid.Rows
+                ' A grouped grid gets the caption of each group above its rows.
+                If groups.ContainsKey(n) Then worksheet.Rows(i).Cells(0).Value = groups(n) : i += 1
+                n += 1
                 For j As Integer = 0 To cols.Count - 1
                     Dim v As Object = r.Cells(cols(j)).Value
                     If cols(j).Lookup IsNot Nothing AndAlso v IsNot Nothing AndAlso Not TypeOf v Is DBNull Then v = cols(j).FormatValue(v)

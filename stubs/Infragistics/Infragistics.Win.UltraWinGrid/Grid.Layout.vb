@@ -348,6 +348,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Columns = New ColumnsCollection(Me)
             Override = New UltraGridOverride(layout)
             Summaries = New SummarySettingsCollection(Me)
+            SortedColumns = New SortedColumnsCollection(Me)
         End Sub
 
         Public ReadOnly Property Layout As UltraGridLayout
@@ -356,7 +357,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Key As String = ""
         Public ReadOnly Property Columns As ColumnsCollection
         Public ReadOnly Property Override As UltraGridOverride
-        Public ReadOnly Property SortedColumns As New SortedColumnsCollection
+        Public ReadOnly Property SortedColumns As SortedColumnsCollection
         Public ReadOnly Property Summaries As SummarySettingsCollection
         Public Property ScrollTipField As String
         ''' <summary>The template UltraGridRow.ShowEditTemplate shows.</summary>
@@ -749,10 +750,29 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
     End Class
 
-    ''' <summary>The columns the grid is sorted by (the last one the user sorted by).</summary>
+    ''' <summary>The columns the grid is sorted by (the last one the user sorted by), and the column that groups its rows.</summary>
     Public Class SortedColumnsCollection
         Implements IEnumerable
+        Private ReadOnly _band As UltraGridBand
         Private ReadOnly _list As New List(Of UltraGridColumn)
+        Friend Sub New(band As UltraGridBand)
+            _band = band
+        End Sub
+        ''' <summary>Key of the column whose equal values form the groups of rows (OutlookGroupBy view), or Nothing.</summary>
+        Friend Property GroupByKey As String
+        ''' <summary>Sorts by the column; with groupBy the grid shows its rows in groups of the column's values.</summary>
+        Public Function Add(column As UltraGridColumn, descending As Boolean, groupBy As Boolean) As Integer
+            SetSorted(column)
+            GroupByKey = If(groupBy, column.Key, Nothing)
+            _band.Layout.Grid?.SortRows(column, descending)
+            Return 0
+        End Function
+        ''' <summary>Ends sorting and grouping.</summary>
+        Public Sub Clear()
+            SetSorted(Nothing)
+            GroupByKey = Nothing
+            _band.Layout.Grid?.SortRows(Nothing, False)
+        End Sub
         Friend Sub SetSorted(c As UltraGridColumn)
             _list.Clear()
             If c IsNot Nothing Then _list.Add(c)

@@ -1,7 +1,7 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid.UltraGrid (stubs/Infragistics): a grid built on a DataGridView. It binds
 ' its DataSource (DataView, DataTable, list), raises InitializeLayout so the program sets up the columns, shows the
 ' rows with the columns' captions, widths, formats, alignments and looked-up texts, lets the user sort, filter
-' (filter row), edit and delete where allowed, shows summaries in a footer and raises the grid events.
+' (filter row), group (OutlookGroupBy view), edit and delete where allowed, shows summaries in a footer and raises the grid events.
 Imports Infragistics.Win
 
 Namespace Infragistics.Win.UltraWinGrid
@@ -167,6 +167,9 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
             BuildColumns()
             View.DataSource = _list
+            ' A grouping stays over a new data source that has the column.
+            Dim groupBy As UltraGridColumn = If(band.SortedColumns.GroupByKey Is Nothing, Nothing, band.Columns.Find(band.SortedColumns.GroupByKey))
+            If groupBy IsNot Nothing Then band.SortedColumns.Add(groupBy, False, True)
             ApplyLayout()
             AutoSizeColumns()
             If InitializeRowEvent IsNot Nothing Then
@@ -831,6 +834,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub View_Sorted(sender As Object, e As EventArgs) Handles View.Sorted
             Dim band As UltraGridBand = _layout.Bands(0)
             band.SortedColumns.SetSorted(If(View.SortedColumn Is Nothing, Nothing, TryCast(View.SortedColumn.Tag, UltraGridColumn)))
+            ' In a grouped grid the rows are sorted within their groups.
+            Dim dv As DataView = TryCast(_list, DataView)
+            If band.SortedColumns.GroupByKey IsNot Nothing AndAlso dv IsNot Nothing AndAlso Not dv.Sort.StartsWith("[" & band.SortedColumns.GroupByKey & "]") Then dv.Sort = "[" & band.SortedColumns.GroupByKey & "], " & dv.Sort
+            MarkGroups()
             RaiseEvent AfterSortChange(Me, New BandEventArgs(band))
             _footer.Invalidate()
         End Sub
@@ -842,6 +849,73 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             View.Focus()
+        End Sub
+
+#End Region
+
+#Region "Group-by rows (OutlookGroupBy view)"
+
+        Private _groups As New Dictionary(Of Integer, String)
+
+        ''' <summary>Sorts the bound DataView by the column (Nothing: unsorted) and shows the groups anew.</summary>
+        Friend Sub SortRows(col As UltraGridColumn, descending As Boolean)
+            Dim dv As DataView = TryCast(_list, DataView)
+            If dv IsNot Nothing Then dv.Sort = If(col Is Nothing, "", "[" & col.Key & "]" & If(descending, " DESC", ""))
+            MarkGroups()
+            RaiseEvent AfterSortChange(Me, New BandEventArgs(_layout.Bands(0)))
+        End Sub
+
+        ''' <summary>The caption of each group by the index of its first row, such as "Konto: 8400 Erlöse (2 Elemente)".</summary>
+        Friend Function GroupCaptions() As Dictionary(Of Integer, String)
+            Dim result As New Dictionary(Of Integer, String)
+            Dim band As UltraGridBand = _layout.Bands(0)
+            Dim col As UltraGridColumn = If(band.SortedColumns.GroupByKey Is Nothing, Nothing, band.Columns.Find(band.SortedColumns.GroupByKey))
+            If col Is Nothing OrElse ListCount = 0 Then Return result
+            Dim first As Integer = 0
+            Dim firstText As String = col.FormatValue(RowAt(0).Cells(col).Value)
+            For i As Integer = 1 To ListCount
+                Dim text As String = If(i < ListCount, col.FormatValue(RowAt(i).Cells(col).Value), Nothing)
+                If text <> firstText OrElse i = ListCount Then
+                    result(first) = String.Format("{0}: {1} ({2} {3})", col.Header.Caption, firstText, i - first, If(i - first = 1, "Element", "Elemente"))
+                    first = i : firstText = text
+                End If
+            Next
+            Return result
+        End Function
+
+        ''' <summary>Gives the first row of each group room above its cells for the group caption.</summary>
+        Private Sub MarkGroups()
+            Dim had As Boolean = _groups.Count > 0
+            _groups = GroupCaptions()
+            If Not had AndAlso _groups.Count = 0 Then Return
+            For Each r As DataGridViewRow In View.Rows
+                Dim top As Integer = If(_groups.ContainsKey(r.Index), View.RowTemplate.Height, 0)
+                r.DefaultCellStyle.Padding = New Padding(0, top, 0, 0)
+                r.Height = View.RowTemplate.Height + top
+            Next
+        End Sub
+
+        Private Sub View_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles View.DataBindingComplete
+            MarkGroups()
+        End Sub
+
+        Private Sub View_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles View.RowPostPaint
+            Dim caption As String = Nothing
+            If Not _groups.TryGetValue(e.RowIndex, caption) Then Return
+            Dim area As New Rectangle(e.RowBounds.X, e.RowBounds.Y, e.RowBounds.Width, View.RowTemplate.Height)
+            e.Graphics.FillRectangle(SystemBrushes.Control, area)
+            TextRenderer.DrawText(e.Graphics, caption, View.Font, area, SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+        End Sub
+
+        ''' <summary>In the OutlookGroupBy view the header's context menu groups the rows by the column or ends the grouping.</summary>
+        Private Sub View_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles View.ColumnHeaderMouseClick
+            Dim col As UltraGridColumn = ColumnOf(View, e.ColumnIndex)
+            If e.Button <> MouseButtons.Right OrElse col Is Nothing OrElse _layout.ViewStyleBand <> ViewStyleBand.OutlookGroupBy Then Return
+            Dim sorted As SortedColumnsCollection = _layout.Bands(0).SortedColumns
+            Dim menu As New ContextMenuStrip
+            menu.Items.Add("Nach '" & col.Header.Caption & "' gruppieren", Nothing, Sub() sorted.Add(col, False, True))
+            menu.Items.Add("Gruppierung aufheben", Nothing, Sub() sorted.Clear()).Enabled = sorted.GroupByKey IsNot Nothing
+            menu.Show(View, View.PointToClient(Cursor.Position))
         End Sub
 
 #End Region
