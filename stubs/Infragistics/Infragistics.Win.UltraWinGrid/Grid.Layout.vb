@@ -760,6 +760,12 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         ''' <summary>Key of the column whose equal values form the groups of rows (OutlookGroupBy view), or Nothing.</summary>
         Friend Property GroupByKey As String
+        ''' <summary>The band's column of GroupByKey, or Nothing (no grouping, or a data source without it).</summary>
+        Friend ReadOnly Property GroupByColumn As UltraGridColumn
+            Get
+                Return If(GroupByKey Is Nothing, Nothing, _band.Columns.Find(GroupByKey))
+            End Get
+        End Property
         ''' <summary>Sorts by the column; with groupBy the grid shows its rows in groups of the column's values.</summary>
         Public Function Add(column As UltraGridColumn, descending As Boolean, groupBy As Boolean) As Integer
             SetSorted(column)

@@ -168,7 +168,7 @@ Namespace Infragistics.Win.UltraWinGrid
             BuildColumns()
             View.DataSource = _list
             ' A grouping stays over a new data source that has the column.
-            Dim groupBy As UltraGridColumn = If(band.SortedColumns.GroupByKey Is Nothing, Nothing, band.Columns.Find(band.SortedColumns.GroupByKey))
+            Dim groupBy As UltraGridColumn = band.SortedColumns.GroupByColumn
             If groupBy IsNot Nothing Then band.SortedColumns.Add(groupBy, False, True)
             ApplyLayout()
             AutoSizeColumns()
@@ -868,8 +868,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>The caption of each group by the index of its first row, such as "Konto: 8400 Erlöse (2 Elemente)".</summary>
         Friend Function GroupCaptions() As Dictionary(Of Integer, String)
             Dim result As New Dictionary(Of Integer, String)
-            Dim band As UltraGridBand = _layout.Bands(0)
-            Dim col As UltraGridColumn = If(band.SortedColumns.GroupByKey Is Nothing, Nothing, band.Columns.Find(band.SortedColumns.GroupByKey))
+            Dim col As UltraGridColumn = _layout.Bands(0).SortedColumns.GroupByColumn
             If col Is Nothing OrElse ListCount = 0 Then Return result
             Dim first As Integer = 0
             Dim firstText As String = col.FormatValue(RowAt(0).Cells(col).Value)
