@@ -34,6 +34,7 @@ Partial Public Class Kasse
             ReadConnectionCaption()
             ReadSelectedCashBoxCaption()
             loadDaten()
+            ClearInput()
             geladen = True
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)

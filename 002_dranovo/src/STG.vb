@@ -118,6 +118,7 @@ Module STG
 
             oInSecurity.AddAccessRule(New FileSystemAccessRule(AccountName, NewRights, AccessControlType.Allow))
             IO.File.SetAccessControl(FilePath, oInSecurity)
+        Catch ex As PlatformNotSupportedException
         Catch ex As Exception
             If AccountName = "Jeder" Then
                 AddFileAccess(FilePath, "Everyone", NewRights)

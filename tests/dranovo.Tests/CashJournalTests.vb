@@ -71,6 +71,16 @@ Public Class CashJournalTests
     End Sub
 
     <Fact>
+    Public Sub NewBookingPaneShowsTheDefaultTaxRateFromTheStart()
+        Using db As New ProgramDatabase
+            CFG.App.DefaultTaxValue = 7
+            Dim main As Kasse = OpenMain()
+            Assert.Equal(7.0, CDbl(main.MWST.Value))
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PeriodsShowTheirBookingsAndTotals()
         Using db As New ProgramDatabase
             ProgramDatabase.Book(#12/31/2025#, 5, 0)
