@@ -272,11 +272,13 @@ Namespace TXTextControl
         ''' <summary>Font of the character at pos (for printing).</summary>
         Friend Function FontAt(pos As Integer) As Font
             If pos >= Text.Length Then Return Box.Font
+            Dim keepS As Integer = Box.SelectionStart, keepL As Integer = Box.SelectionLength
             Busy += 1
             Try
                 Box.Select(pos, 1)
                 Return If(Box.SelectionFont, Box.Font)
             Finally
+                Box.Select(keepS, keepL)
                 Busy -= 1
             End Try
         End Function
