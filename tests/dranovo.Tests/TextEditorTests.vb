@@ -119,6 +119,21 @@ Public Class TextEditorTests
     End Sub
 
     <Fact>
+    Public Sub TextTypedAfterAnEmptyLineArrivesAtTheCaret()
+        Using answerer As New MessageBoxAnswerer(DialogResult.No)
+            Dim editor As frmTextEditor = NewEditor("Zeile eins" & vbLf & vbLf & "Zeile drei")
+            Dim box As RichTextBox = editor.TextControl1.Controls.OfType(Of RichTextBox).Single
+            ' Each key arrives as WM_CHAR; the editor's Changed handler (page count) runs in between.
+            For Each c As Char In "xyz"
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                Application.DoEvents()
+            Next
+            Assert.Equal("Zeile eins" & vbLf & vbLf & "Zeile dreixyz", editor.TextControl1.Text)
+            editor.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrintingSendsTheDocumentToThePrinter()
         Using answerer As New MessageBoxAnswerer(DialogResult.No)
             Dim editor As frmTextEditor = NewEditor("Kassenbericht Dezember")
