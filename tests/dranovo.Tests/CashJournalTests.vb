@@ -193,6 +193,31 @@ Public Class CashJournalTests
         End Using
     End Sub
 
+    ''' <summary>The account and cost-centre combos choose nothing by themselves, neither when the window
+    ''' binds them nor when saved settings change their lists and bind them again.</summary>
+    <Fact>
+    Public Sub BookingWithoutChoosingHasNoAccountAndNoCostCentre()
+        Using db As New ProgramDatabase
+            STG.cdCashBox.executeCommand("insert into StmKasseSK (Klasse, Konto, Bezeichnung, MWST, aktiv, keyauto) values ('4', '4930', 'Bürobedarf', 19, 1, '0')")
+            STG.cdCashBox.executeCommand("insert into StmKasseSK (Klasse, Konto, Bezeichnung, MWST, aktiv, keyauto) values ('1', '1360', 'Geldtransit', 0, 1, '0')")
+            STG.cdCashBox.executeCommand("insert into KS (Nummer, Bezeichnung) values ('100', 'Verwaltung')")
+            STG.cdCashBox = New clsDataCashBox
+            Dim main As Kasse = OpenMain()
+            For Each text As String In {"Einlage", "Einlage 2"}
+                main.Datum.Value = Today
+                main.Buchungstext.Text = text
+                main.Einnahme.Value = 500.0
+                main.MWST.Value = 0.0
+                MessageBoxAnswerer.Click(main.cmdAdd)
+                Assert.Equal(DBNull.Value, Stored("select Konto from Kasse where Buchungstext like '" & text & "'"))
+                Assert.Equal(DBNull.Value, Stored("select KS from Kasse where Buchungstext like '" & text & "'"))
+                MessageBoxAnswerer.OnDialog(Of dlgConfKasse)(Sub(d) d.cmdOK.PerformClick())
+                MessageBoxAnswerer.ClickTool(main, "Einstellungen")
+            Next
+            main.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub EditAndDeleteABooking()
         Using db As New ProgramDatabase

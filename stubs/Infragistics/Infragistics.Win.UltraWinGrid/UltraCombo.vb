@@ -1,6 +1,6 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid UltraCombo, UltraDropDown and UltraGridRowEditTemplate (stubs/Infragistics):
-' UltraCombo is a ComboBox that binds DataSource/ValueMember/DisplayMember, raises InitializeLayout, keeps Value and
-' shows the visible columns of its layout in the drop-down list; UltraDropDown is the invisible list a grid column
+' UltraCombo is a ComboBox that binds DataSource/ValueMember/DisplayMember, raises InitializeLayout, keeps Value (no row
+' chosen until the user or the code chooses one) and shows the visible columns of its layout in the drop-down list; UltraDropDown is the invisible list a grid column
 ' uses to show texts for values; the row edit template is a panel.
 Imports Infragistics.Win
 
@@ -16,6 +16,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _value As Object = DBNull.Value
         Private _style As UltraComboStyle
         Private _setting As Boolean
+        Private _dataSource As Object
 
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
         Public Event ValueChanged As EventHandler
@@ -61,12 +62,13 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>The list to choose from; setting it binds and raises InitializeLayout.</summary>
         Public Shadows Property DataSource As Object
             Get
-                Return MyBase.DataSource
+                Return _dataSource
             End Get
             Set(value As Object)
                 _setting = True
                 Try
-                    MyBase.DataSource = value
+                    _dataSource = value
+                    MyBase.DataSource = If(value Is Nothing, Nothing, New ComboList(Me, value))
                 Finally
                     _setting = False
                 End Try
@@ -238,6 +240,27 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
+
+        ''' <summary>The combo's own view of its list: a change of the list (and the position it brings, the first row)
+        ''' chooses nothing; the combo shows its kept value again.</summary>
+        Private Class ComboList
+            Inherits BindingSource
+            Private ReadOnly _owner As UltraCombo
+            Public Sub New(owner As UltraCombo, list As Object)
+                MyBase.New(list, "")
+                _owner = owner
+            End Sub
+            Protected Overrides Sub OnListChanged(e As ListChangedEventArgs)
+                If _owner Is Nothing Then MyBase.OnListChanged(e) : Return ' raised by the base constructor already
+                _owner._setting = True
+                Try
+                    MyBase.OnListChanged(e)
+                Finally
+                    _owner._setting = False
+                End Try
+                _owner.ShowValue()
+            End Sub
+        End Class
     End Class
 
     ''' <summary>A list of values with texts that a grid column shows for its values (EditorComponent).</summary>
