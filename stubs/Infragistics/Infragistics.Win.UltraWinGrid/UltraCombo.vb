@@ -1,7 +1,7 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid UltraCombo, UltraDropDown and UltraGridRowEditTemplate (stubs/Infragistics):
 ' UltraCombo is a ComboBox that binds DataSource/ValueMember/DisplayMember, raises InitializeLayout, keeps Value (no row
-' chosen until the user or the code chooses one) and shows the visible columns of its layout in the drop-down list; UltraDropDown is the invisible list a grid column
-' uses to show texts for values; the row edit template is a panel.
+' chosen until the user or the code chooses one) and shows the visible columns of its layout in the drop-down list;
+' UltraDropDown is the invisible list a grid column uses to show texts for values; the row edit template is a panel.
 Imports Infragistics.Win
 
 Namespace Infragistics.Win.UltraWinGrid
