@@ -187,9 +187,11 @@ Partial Public Class Kasse
         End Try
     End Sub
 
+    ''' <summary>The day block of the Kasseninfo bar and the calendar show day d.</summary>
     Private Sub ShowDayInfo(ByVal d As Date)
         Try
             UltraExplorerBar1.Groups("day").Text = "Tag: " & Format(d, "dddd, dd.MM.yyyy")
+            UltraCalendarInfo1.GetDay(d, True).Activated = True
             FillTotals(cdCashBox.getTagesBestand(d), cdCashBox.getTagesUmsatz(DateToSystemDataExpression(d)), TAnfang, TEin, TAus, TGes, TEnd)
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)

@@ -105,6 +105,30 @@ Public Class CashJournalTests
     End Sub
 
     <Fact>
+    Public Sub ADayClickedInTheCalendarShowsItsPeriodAndThatDaysTotals()
+        Using db As New ProgramDatabase
+            ProgramDatabase.Book(#1/10/2026#, 100, 0)
+            ProgramDatabase.Book(#2/5/2026#, 20, 0)
+            ProgramDatabase.Book(#2/5/2026#, 0, 30)
+            ProgramDatabase.Book(#2/6/2026#, 7, 0)
+            Dim main As Kasse = OpenMain()
+            main.DrabetroDateRangeEditor1.gotoDateRange(#1/1/2026#)
+            ' January's weeks end on Sunday 8 February: the calendar shows them once it follows the period.
+            Dim day As Rectangle = main.UltraMonthViewMulti1.GetDayRectangle(#2/5/2026#)
+            Assert.False(day.IsEmpty)
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.UltraMonthViewMulti1,
+                {New MouseEventArgs(MouseButtons.Left, 1, day.X + day.Width \ 2, day.Y + day.Height \ 2, 0)})
+            Application.DoEvents()
+            Assert.Equal(#2/1/2026#, main.DrabetroDateRangeEditor1.activeDateSpan.DatumVon)
+            Assert.Equal(3, main.UltraGrid1.Rows.Count)
+            Assert.Equal("Tag: Donnerstag, 05.02.2026", main.UltraExplorerBar1.Groups("day").Text)
+            Assert.Equal({"100,00", "20,00", "30,00", "-10,00", "90,00"}, Totals(main.TAnfang, main.TEin, main.TAus, main.TGes, main.TEnd))
+            Assert.Empty(db.Answerer.Messages)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SecondCashBoxShowsItsOwnBookings()
         Using db As New ProgramDatabase
             STG.cdCashBox.executeCommand("insert into vzcbx (Bezeichnung, ivalue) values ('Kassenbuch 2', 0)")
