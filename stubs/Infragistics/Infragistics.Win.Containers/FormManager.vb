@@ -1,6 +1,7 @@
 ' Stand-in for Infragistics.Win.UltraWinForm (stubs/Infragistics): UltraFormManager keeps the form's style settings;
 ' the window keeps its own frame here, so when the form loads the manager hides its dock areas (which would draw
-' the styled frame) and takes their room off the client size.
+' the styled frame) and takes their room off the client size. The client size the designer gives stays when a title bar
+' comes with the form's Text.
 Namespace Infragistics.Win.UltraWinForm
 
     Public Enum DockedPosition
@@ -31,6 +32,7 @@ Namespace Infragistics.Win.UltraWinForm
         Implements ISupportInitialize
 
         Private _form As Form
+        Private _clientSize As Size
 
         Public Sub New()
         End Sub
@@ -47,11 +49,29 @@ Namespace Infragistics.Win.UltraWinForm
                 Return _form
             End Get
             Set(value As Form)
-                If _form IsNot Nothing Then RemoveHandler _form.Load, AddressOf Form_Load
+                If _form IsNot Nothing Then
+                    RemoveHandler _form.Load, AddressOf Form_Load
+                    RemoveHandler _form.ClientSizeChanged, AddressOf Form_ClientSizeChanged
+                    RemoveHandler _form.TextChanged, AddressOf Form_TextChanged
+                End If
                 _form = value
-                If _form IsNot Nothing Then AddHandler _form.Load, AddressOf Form_Load
+                If _form IsNot Nothing Then
+                    AddHandler _form.Load, AddressOf Form_Load
+                    AddHandler _form.ClientSizeChanged, AddressOf Form_ClientSizeChanged
+                    AddHandler _form.TextChanged, AddressOf Form_TextChanged
+                End If
             End Set
         End Property
+
+        Private Sub Form_ClientSizeChanged(sender As Object, e As EventArgs)
+            _clientSize = _form.ClientSize
+        End Sub
+
+        ''' <summary>A form without control box gets its title bar with its Text: Mono then keeps the form's outer size and
+        ''' later takes the bar off the client size; giving the client size again keeps the size its designer gave it.</summary>
+        Private Sub Form_TextChanged(sender As Object, e As EventArgs)
+            If Not _form.IsHandleCreated AndAlso Not _clientSize.IsEmpty Then _form.ClientSize = _clientSize
+        End Sub
 
         Private Sub Form_Load(sender As Object, e As EventArgs)
             Dim w As Integer = 0, h As Integer = 0

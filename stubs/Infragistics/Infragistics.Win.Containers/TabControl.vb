@@ -1,6 +1,7 @@
 ' Stand-in for Infragistics.Win.UltraWinTabControl and Infragistics.Win.UltraWinTabs (stubs/Infragistics): UltraTabControl
 ' as a panel with a drawn tab strip that swaps its UltraTabPageControls; the shared controls page's controls move onto
-' the page shown, so they appear on every tab. Style Wizard (8) shows no strip; the code switches the pages.
+' the page shown, so they appear on every tab. Style Wizard (8) shows no strip; the code switches the pages. Nor
+' does a control whose pages the designer made as large as itself (no room was left for a strip).
 Imports Infragistics.Win.UltraWinTabs
 
 Namespace Infragistics.Win.UltraWinTabs
@@ -218,6 +219,8 @@ Namespace Infragistics.Win.UltraWinTabControl
         Implements ISupportInitialize
 
         Private _initializing As Boolean
+        Private ReadOnly _designedPages As New List(Of Size)
+        Private _noStrip As Boolean
         Private _selected As UltraTab
         Private _style As UltraTabControlStyle
         Private _orientation As TabOrientation
@@ -348,6 +351,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
             MyBase.OnControlAdded(e)
             If TypeOf e.Control Is UltraTabPageControl Then
+                If _initializing Then _designedPages.Add(e.Control.Size)
                 e.Control.Dock = DockStyle.Fill
                 e.Control.Visible = _selected IsNot Nothing AndAlso e.Control Is _selected.TabPage
             ElseIf TypeOf e.Control Is UltraTabSharedControlsPage Then
@@ -361,7 +365,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             _tabRects.Clear()
             Dim pad As Padding = Padding.Empty
             Dim shown As List(Of UltraTab) = Tabs.Where(Function(t) t.Visible).ToList()
-            If _style <> UltraTabControlStyle.Wizard AndAlso shown.Count > 0 Then
+            If _style <> UltraTabControlStyle.Wizard AndAlso Not _noStrip AndAlso shown.Count > 0 Then
                 Dim h As Integer = Font.Height + 8
                 If _orientation = TabOrientation.LeftTop Then
                     Dim w As Integer = Math.Max(MinTabWidth, 40)
@@ -430,8 +434,11 @@ Namespace Infragistics.Win.UltraWinTabControl
             _initializing = True
         End Sub
 
+        ''' <summary>Pages that the designer made as large as the control leave no room for a strip: it shows none.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             _initializing = False
+            _noStrip = _designedPages.Count > 0 AndAlso _designedPages.All(Function(s) s = Size)
+            _designedPages.Clear()
             If _selected Is Nothing Then _selected = Tabs.FirstOrDefault(Function(t) t.Visible)
             ShowSelectedPage()
             LayoutStrip()
