@@ -170,7 +170,7 @@ Namespace Infragistics.Win.UltraWinEditors
                     c.Dispose()
                 Next
                 For Each item As ValueListItem In _items
-                    Dim rb As New RadioButton With {.Text = item.ToString(), .Tag = item, .AutoSize = True, .Checked = item Is _checked,
+                    Dim rb As New RadioButton With {.Text = item.ToString(), .Tag = item, .Checked = item Is _checked,
                         .TabStop = TabStop, .BackColor = Color.Transparent}
                     AddHandler rb.CheckedChanged, AddressOf Radio_CheckedChanged
                     Controls.Add(rb)
@@ -192,7 +192,8 @@ Namespace Infragistics.Win.UltraWinEditors
             MyBase.OnLayout(e)
             Dim y As Integer = 2
             For Each rb As RadioButton In Controls.OfType(Of RadioButton)()
-                rb.Location = New Point(2, y)
+                ' A line of text high (Mono's own size for a radio button is twice that).
+                rb.Bounds = New Rectangle(2, y, rb.GetPreferredSize(Size.Empty).Width, FontHeight + 4)
                 y += rb.Height + _spacing
             Next
         End Sub

@@ -317,6 +317,15 @@ Namespace Infragistics.Win.Misc
         Public Property HeaderPosition As GroupBoxHeaderPosition
         Public Property UseAppStyling As Boolean = True
 
+        ''' <summary>Without a Text there is no header: the content starts at the padding, not below a line of text.</summary>
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Dim r As Rectangle = MyBase.DisplayRectangle
+                If String.IsNullOrEmpty(Text) Then r = New Rectangle(r.X, Padding.Top, r.Width, Math.Max(0, ClientSize.Height - Padding.Vertical))
+                Return r
+            End Get
+        End Property
+
         Private Sub ContentPadding_Changed(sender As Object, e As EventArgs) Handles _contentPadding.Changed
             MyBase.Padding = Padding.Add(New Padding(3), _contentPadding.ToPadding())
         End Sub
