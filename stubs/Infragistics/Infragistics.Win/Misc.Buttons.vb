@@ -356,7 +356,9 @@ Namespace Infragistics.Win.Misc
             Select Case style
                 Case UIElementButtonStyle.Borderless, UIElementButtonStyle.FlatBorderless
                     b.FlatStyle = FlatStyle.Flat
-                    b.FlatAppearance.BorderSize = 0
+                    ' A button shown by its picture alone keeps an outline, as its picture may be a blank placeholder.
+                    b.FlatAppearance.BorderSize = If(String.IsNullOrEmpty(b.Text), 1, 0)
+                    b.FlatAppearance.BorderColor = SystemColors.ControlDark
                 Case Else
                     If app IsNot Nothing AndAlso Not app.BorderColor.IsEmpty Then
                         b.FlatStyle = FlatStyle.Flat
