@@ -193,7 +193,7 @@ Namespace Infragistics.Win.UltraWinEditors
             Dim y As Integer = 2
             For Each rb As RadioButton In Controls.OfType(Of RadioButton)()
                 ' A line of text high (Mono's own size for a radio button is twice that).
-                rb.Bounds = New Rectangle(2, y, rb.GetPreferredSize(Size.Empty).Width, FontHeight + 4)
+                rb.Bounds = New Rectangle(2, y, rb.GetPreferredSize(Size.Empty).Width, rb.Font.Height + 4)
                 y += rb.Height + _spacing
             Next
         End Sub
