@@ -109,11 +109,9 @@ Partial Public Class Kasse
         Buchungstext.Focus()
     End Sub
 
-    ''' <summary>After a change the grid, the totals and the status bar show the stored bookings.</summary>
+    ''' <summary>After a change the grid, the totals and the status bar show the stored bookings of the period.</summary>
     Private Sub BookingsChanged()
-        UltraGrid1.DataSource = cdCashBox.TableCBXToView
-        ZusatzInfos(True, True, True)
-        RefreshStatus()
+        loadDaten()
     End Sub
 
     ''' <summary>The "copy" tool: the active booking goes into the new-booking pane.</summary>
