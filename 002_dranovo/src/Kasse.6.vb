@@ -368,7 +368,9 @@ Partial Public Class Kasse
                 Case "fix"
                     FixMonth()
                 Case "BC"
-                    If cdCashBox.checkBestand(DrabetroDateRangeEditor1.activeDateSpan.DatumVon) = DialogResult.OK Then
+                    If CFG.App.KasseBestandschecking = typBestandsprüfung.keine Then
+                        msgDRABETRO("Es wurde nichts geprüft: In den Einstellungen ist 'Keine Bestandsprüfung durchführen' gewählt.", MsgBoxStyle.Exclamation, "Bestandskontrolle")
+                    ElseIf cdCashBox.checkBestand(DrabetroDateRangeEditor1.activeDateSpan.DatumVon) = DialogResult.OK Then
                         msgDRABETRO("Der Kassenbestand ist ab " & Format(DrabetroDateRangeEditor1.activeDateSpan.DatumVon, "d") & " an keinem Tag negativ.", MsgBoxStyle.OkOnly, "Bestandskontrolle")
                     End If
                 Case "DATEV"
