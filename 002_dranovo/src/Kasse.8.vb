@@ -55,11 +55,7 @@ Partial Public Class Kasse
         Try
             Dim d As Date = CDate(Datum.Value).Date
             Dim ein As Double = ValueDouble(Einnahme.Value), aus As Double = ValueDouble(Ausgabe.Value)
-            If ein = 0 And aus = 0 Then
-                msgDRABETRO("Bitte geben Sie eine Einnahme oder eine Ausgabe ein.", MsgBoxStyle.Exclamation, "Neue Buchung")
-                Return False
-            End If
-            If Not BookingAllowed(d, aus) Then Return False
+            If Not AmountGiven(ein, aus) OrElse Not BookingAllowed(d, aus) Then Return False
 
             With cdCashBox.DataSet1.Tables(cdCashBox.SelectedCashBoxTableName)
                 Dim row As DataRow = .NewRow
@@ -75,6 +71,13 @@ Partial Public Class Kasse
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
             Return False
         End Try
+    End Function
+
+    ''' <summary>A booking needs an income or an expense.</summary>
+    Private Function AmountGiven(ByVal Ein As Double, ByVal Aus As Double) As Boolean
+        If Ein <> 0 Or Aus <> 0 Then Return True
+        msgDRABETRO("Bitte geben Sie eine Einnahme oder eine Ausgabe ein.", MsgBoxStyle.Exclamation, "Neue Buchung")
+        Return False
     End Function
 
     ''' <summary>A fixed month takes no booking; an expense must pass the stock check.</summary>

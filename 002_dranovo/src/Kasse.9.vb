@@ -117,7 +117,7 @@ Partial Public Class Kasse
         If Not act.checkRow("Es ist keine Vorlage aktiviert.") Then Exit Sub
         Dim tmpl As DataRow = CType(UltraGrid2.ActiveRow.ListObject, DataRowView).Row
         Dim d As Date = CDate(DatumTemplate.Value).Date
-        If Not BookingAllowed(d, ValueDouble(tmpl("Ausgabe"))) Then Exit Sub
+        If Not AmountGiven(ValueDouble(tmpl("Einnahme")), ValueDouble(tmpl("Ausgabe"))) OrElse Not BookingAllowed(d, ValueDouble(tmpl("Ausgabe"))) Then Exit Sub
         With cdCashBox.DataSet1.Tables(cdCashBox.SelectedCashBoxTableName)
             Dim row As DataRow = .NewRow
             row("Datum") = d
