@@ -74,8 +74,12 @@ Public Class dlgImportData
                 OpenInternalExcelSK()
             Else
                 Dim DRABETROFileDialogManager As New GardeNia.DRABETROFileDialogManager
-                If DRABETROFileDialogManager.showOpenFileDialog(Me, New GardeNia.DRABETROTypeFile() {GardeNia.DRABETROTypeFile.xls}) = Windows.Forms.DialogResult.OK Then
-                    OpenExcelSK(DRABETROFileDialogManager.FileName)
+                If DRABETROFileDialogManager.showOpenFileDialog(Me, New GardeNia.CustomFileType("Excel-Dokument", ".xls"), New GardeNia.CustomFileType("DRABETRO-Datei", ".dat")) = Windows.Forms.DialogResult.OK Then
+                    If IO.Path.GetExtension(DRABETROFileDialogManager.FileName).ToLower = ".dat" Then
+                        OpenDatSK(DRABETROFileDialogManager.FileName)
+                    Else
+                        OpenExcelSK(DRABETROFileDialogManager.FileName)
+                    End If
                 End If
             End If
         Catch ex As Exception
