@@ -149,16 +149,42 @@ Public Class CashJournalTests
             ProgramDatabase.Book(Today, 0, 40, Text:="Porto")
             Dim main As Kasse = OpenMain()
             For Each tool As String In {"msXLS1", "xlsMonth"}
-                Dim file As String = Path.Combine(db.DataDirectory, tool & ".xls")
-                db.Answerer.FileName = file
-                MessageBoxAnswerer.ClickTool(main, tool)
-                Using stream As New FileStream(file, FileMode.Open)
-                    Dim sheet = New HSSFWorkbook(stream).GetSheetAt(0)
-                    Dim texts = Enumerable.Range(0, sheet.LastRowNum + 1).SelectMany(Function(r) sheet.GetRow(r).Cells.Select(Function(c) c.ToString))
-                    Assert.Contains("Porto", texts)
-                    If tool = "xlsMonth" Then Assert.Contains("60", texts)
-                End Using
+                Dim texts = Exported(db, main, tool)
+                Assert.Contains("Porto", texts)
+                If tool = "xlsMonth" Then Assert.Contains("60", texts)
             Next
+            main.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Exports through the Excel tool and reads back the texts of the file's cells.</summary>
+    Private Shared Function Exported(ByVal db As ProgramDatabase, ByVal main As Kasse, ByVal tool As String) As List(Of String)
+        Dim file As String = Path.Combine(db.DataDirectory, tool & ".xls")
+        db.Answerer.FileName = file
+        MessageBoxAnswerer.ClickTool(main, tool)
+        Using stream As New FileStream(file, FileMode.Open)
+            Dim sheet = New HSSFWorkbook(stream).GetSheetAt(0)
+            Return Enumerable.Range(0, sheet.LastRowNum + 1).SelectMany(Function(r) sheet.GetRow(r).Cells.Select(Function(c) c.ToString)).ToList
+        End Using
+    End Function
+
+    ''' <summary>Bookings store the account's ID; the month list names the account and the cost centre.</summary>
+    <Fact>
+    Public Sub MonthListNamesTheAccountAndTheCostCentre()
+        Using db As New ProgramDatabase
+            STG.cdCashBox.executeCommand("insert into StmKasseSK (Klasse, Konto, Bezeichnung, aktiv) values ('4', '4910', 'Postgebühren', 1)")
+            STG.cdCashBox.executeCommand("insert into KS (Nummer, Bezeichnung) values ('100', 'Verwaltung')")
+            STG.cdCashBox = New clsDataCashBox
+            Dim main As Kasse = OpenMain()
+            main.Datum.Value = Today
+            main.Buchungstext.Text = "Briefmarken"
+            main.Ausgabe.Value = 8.5
+            main.SK.Value = CLng(Stored("select ID from StmKasseSK"))
+            main.CostCenter.Value = "100"
+            Assert.True(main.AddBooking())
+            Dim texts = Exported(db, main, "xlsMonth")
+            Assert.Contains("Postgebühren", texts)
+            Assert.Contains("100 Verwaltung", texts)
             main.Close()
         End Using
     End Sub
@@ -189,6 +215,41 @@ Public Class CashJournalTests
             Assert.Equal(19.0, CDbl(Stored("select UST from Kasse where Buchungstext like 'Verkauf'")))
             Assert.Equal(0.7, CDbl(Stored("select VST from Kasse where Buchungstext like 'Papier'")))
             Assert.Equal("", main.Buchungstext.Text)
+            main.Close()
+        End Using
+    End Sub
+
+    ''' <summary>New, copied and changed bookings dated outside the shown December leave it with December's own totals.</summary>
+    <Fact>
+    Public Sub BookingsOutsideTheShownPeriodLeaveItWithItsOwnTotals()
+        Using db As New ProgramDatabase
+            Dim main As Kasse = OpenMain()
+            main.DrabetroDateRangeEditor1.gotoDateRange(#12/1/2026#)
+            For Each b In {New With {.Datum = #12/14/2026#, .Text = "Einlage", .Ein = 1000.0}, New With {.Datum = #11/15/2026#, .Text = "Verkauf", .Ein = 238.0}}
+                main.Datum.Value = b.Datum
+                main.Buchungstext.Text = b.Text
+                main.Einnahme.Value = b.Ein
+                Assert.True(main.AddBooking())
+            Next
+            Assert.Equal(1, main.UltraGrid1.Rows.Count)
+            Assert.Equal({"238,00", "1.000,00", "1.238,00"}, Totals(main.MAnfang, main.MEin, main.MEnd))
+            Assert.Equal(1238.0, CDbl(STG.cdCashBox.LoadTableCBX()(0)("Bestand")))
+
+            IGGrid.GridFunctions.FindRow(main.UltraGrid1, "Buchungstext", "Einlage", True, True)
+            MessageBoxAnswerer.ClickTool(main, "copy")
+            Assert.True(main.AddBooking())
+            Assert.Equal(1, main.UltraGrid1.Rows.Count)
+            Assert.Equal({"1.238,00", "1.000,00"}, Totals(main.MAnfang, main.MEin))
+
+            IGGrid.GridFunctions.FindRow(main.UltraGrid1, "Buchungstext", "Einlage", True, True)
+            OnNextDialog(Sub(f)
+                             main.EditDatum.Value = #11/20/2026#
+                             MessageBoxAnswerer.Click(main.cmdOK)
+                         End Sub)
+            MessageBoxAnswerer.ClickTool(main, "edit")
+            Assert.Equal(0, main.UltraGrid1.Rows.Count)
+            Assert.Equal({"2.238,00", "0,00", "2.238,00"}, Totals(main.MAnfang, main.MEin, main.MEnd))
+            Assert.Equal("Buchungen: 0", main.UltraStatusBar1.Panels("Anzahl").Text)
             main.Close()
         End Using
     End Sub
@@ -294,6 +355,22 @@ Public Class CashJournalTests
             db.Answerer.Answer = DialogResult.Yes
             MessageBoxAnswerer.ClickTool(main, "del")
             Assert.Equal(1, CInt(Stored("select count(*) from TemplateKasse")))
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmptyTemplateIsNotBooked()
+        Using db As New ProgramDatabase
+            Dim main As Kasse = OpenMain()
+            AnswerInput("LEER")
+            MessageBoxAnswerer.Click(main.cmdTemplate)
+            MessageBoxAnswerer.ClickTool(main, "Vorlagen")
+            IGGrid.GridFunctions.FindRow(main.UltraGrid2, "mcode", "LEER", True, True)
+            main.DatumTemplate.Value = Today
+            MessageBoxAnswerer.ClickTool(main, "add")
+            Assert.Equal(0, CInt(Stored("select count(*) from Kasse")))
+            Assert.Contains("Bitte geben Sie eine Einnahme oder eine Ausgabe ein.", db.Answerer.Messages)
             main.Close()
         End Using
     End Sub

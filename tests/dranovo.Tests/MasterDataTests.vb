@@ -137,6 +137,38 @@ Public Class MasterDataTests
         End Using
     End Sub
 
+    ''' <summary>A DRABETRO .dat file (a table of accounts written by BinaryHandler) chosen in the import's file dialog.</summary>
+    <Fact>
+    Public Sub DatFileImportAddsItsAccounts()
+        Using db As New ProgramDatabase
+            Dim accounts As New DataTable("StmKasseSK")
+            accounts.Columns.Add("ID", GetType(Long))
+            For Each c As String In {"Klasse", "Konto", "Bezeichnung"}
+                accounts.Columns.Add(c, GetType(String))
+            Next
+            accounts.Columns.Add("MWST", GetType(Double))
+            accounts.Rows.Add(1, "4", "4910", "Porto", 0.0)
+            accounts.Rows.Add(2, "4", "4930", "Bürobedarf", 19.0)
+            Dim file As String = Path.Combine(db.DataDirectory, "konten.dat")
+            Dim bh As New DRABETRO.FTPManager.BinaryHandler
+            bh.BinaryFileFromByte(file, bh.BinaryObjectToByte(accounts), True)
+
+            Dim grid = OpenMasterData("SK")
+            MessageBoxAnswerer.OnDialog(Of dlgImportData)(Sub(d)
+                                                              db.Answerer.FileName = file
+                                                              For i As Integer = 1 To 3
+                                                                  MessageBoxAnswerer.Click(d.cmdOpen)
+                                                              Next
+                                                              If d.Visible Then d.Close()
+                                                          End Sub)
+            MessageBoxAnswerer.ClickTool(STG.MasterData, "Import")
+            Assert.True(2 = CInt(Stored("select count(*) from StmKasseSK")), "MSGS:" & String.Join("|", db.Answerer.Messages))
+            Assert.Equal(19.0, CDbl(Stored("select MWST from StmKasseSK where Bezeichnung='Bürobedarf' and Konto='4930'")))
+            Assert.Equal(2, grid.Rows.Count)
+            CloseAll()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DatevTaxKeysAddedAreTheKeysOfTheExport()
         Using db As New ProgramDatabase
