@@ -168,14 +168,17 @@ Public Class CashJournalTests
         End Using
     End Function
 
-    ''' <summary>Bookings store the account's ID; the month list names the account and the cost centre.</summary>
+    ''' <summary>Bookings store the account's ID; the month list, here of cash box 2, names the account and the cost centre.</summary>
     <Fact>
     Public Sub MonthListNamesTheAccountAndTheCostCentre()
         Using db As New ProgramDatabase
             STG.cdCashBox.executeCommand("insert into StmKasseSK (Klasse, Konto, Bezeichnung, aktiv) values ('4', '4910', 'Postgebühren', 1)")
             STG.cdCashBox.executeCommand("insert into KS (Nummer, Bezeichnung) values ('100', 'Verwaltung')")
+            STG.cdCashBox.executeCommand("insert into vzcbx (Bezeichnung, ivalue) values ('Kassenbuch 2', 0)")
+            STG.cdCashBox.AddCasBoxTable(2)
             STG.cdCashBox = New clsDataCashBox
             Dim main As Kasse = OpenMain()
+            main.SelectCashBox(2)
             main.Datum.Value = Today
             main.Buchungstext.Text = "Briefmarken"
             main.Ausgabe.Value = 8.5

@@ -86,13 +86,13 @@ Public Module SQLStrings
         Dim Buchungen As String = ""
         If Client.MainDB.DBSystem = typDatenbank.Access Then
             ' Access uses iif/isnull here, while the other branch uses CASE and ISNULL.
-            ' Kasse.Konto holds StmKasseSK.ID, as in the DATEV list and the statistics.
+            ' A booking's Konto holds StmKasseSK.ID, as in the DATEV list and the statistics.
             Buchungen = "select " & Kassenbuch & ".*, KS.Bezeichnung as Sachkonto, iif(isnull(KS),'',KS + ' ' + iif(isnull(KS.Bezeichnung),'',KS.Bezeichnung)) as Kostenstelle, StmKasseSK.Bezeichnung as Kontoname from ((" & Kassenbuch &
-          ") left join StmKasseSK on Kasse.Konto=StmKasseSK.ID) left join KS on Kasse.KS=KS.Nummer " &
+          ") left join StmKasseSK on " & Kassenbuch & ".Konto=StmKasseSK.ID) left join KS on " & Kassenbuch & ".KS=KS.Nummer " &
           "where year(Datum)=" & value.Year & " and month(Datum)=" & value.Month & " order by Datum, Beleg"
         Else
             Buchungen = "select " & Kassenbuch & ".*, KS.Bezeichnung as Sachkonto, case when KS is null then '' else KS + ' ' + isnull(KS.Bezeichnung,'') end as Kostenstelle, StmKasseSK.Bezeichnung as Kontoname from ((" & Kassenbuch &
-          ") left join StmKasseSK on Kasse.Konto=StmKasseSK.ID) left join KS on Kasse.KS=KS.Nummer " &
+          ") left join StmKasseSK on " & Kassenbuch & ".Konto=StmKasseSK.ID) left join KS on " & Kassenbuch & ".KS=KS.Nummer " &
           "where year(Datum)=" & value.Year & " and month(Datum)=" & value.Month & " order by Datum, Beleg"
         End If
         Return Buchungen
