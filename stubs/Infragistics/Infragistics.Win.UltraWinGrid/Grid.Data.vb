@@ -150,38 +150,13 @@ Namespace Infragistics.Win.UltraWinGrid
             Return If(c.Map.TryGetValue(key, text), text, Nothing)
         End Function
 
-        ''' <summary>The value whose text (in the value list or drop-down editor) is the given text; False when none.</summary>
-        Function LookupValue(editor As Object, text As String, ByRef value As Object) As Boolean
+        ''' <summary>The items of a value list or drop-down editor in its order: each item's value with its text.</summary>
+        Function LookupItems(editor As Object) As List(Of KeyValuePair(Of Object, String))
+            Dim result As New List(Of KeyValuePair(Of Object, String))
             Dim vl As ValueList = TryCast(editor, ValueList)
             If vl IsNot Nothing Then
                 For Each it As ValueListItem In vl.ValueListItems
-                    If String.Equals(it.ToString(), text, StringComparison.CurrentCultureIgnoreCase) Then value = it.DataValue : Return True
-                Next
-                Return False
-            End If
-            Dim ds As Object = Nothing, dm As String = Nothing, vm As String = Nothing, dispM As String = Nothing
-            If Not EditorSource(editor, ds, dm, vm, dispM) OrElse ds Is Nothing Then Return False
-            Dim list As IList = ResolveList(ds, dm)
-            Dim props As PropertyDescriptorCollection = GetProperties(list)
-            Dim pv As PropertyDescriptor = If(String.IsNullOrEmpty(vm), Nothing, props.Find(vm, True))
-            Dim pt As PropertyDescriptor = If(String.IsNullOrEmpty(dispM), Nothing, props.Find(dispM, True))
-            For Each item As Object In list
-                Dim t As Object = If(pt Is Nothing, item, pt.GetValue(item))
-                If t IsNot Nothing AndAlso String.Equals(t.ToString(), text, StringComparison.CurrentCultureIgnoreCase) Then
-                    value = If(pv Is Nothing, item, pv.GetValue(item))
-                    Return True
-                End If
-            Next
-            Return False
-        End Function
-
-        ''' <summary>The values whose text contains the given text (for filtering a looked-up column).</summary>
-        Function LookupValuesContaining(editor As Object, text As String) As List(Of Object)
-            Dim result As New List(Of Object)
-            Dim vl As ValueList = TryCast(editor, ValueList)
-            If vl IsNot Nothing Then
-                For Each it As ValueListItem In vl.ValueListItems
-                    If it.ToString().IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0 Then result.Add(it.DataValue)
+                    result.Add(New KeyValuePair(Of Object, String)(it.DataValue, it.ToString()))
                 Next
                 Return result
             End If
@@ -193,11 +168,22 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim pt As PropertyDescriptor = If(String.IsNullOrEmpty(dispM), Nothing, props.Find(dispM, True))
             For Each item As Object In list
                 Dim t As Object = If(pt Is Nothing, item, pt.GetValue(item))
-                If t IsNot Nothing AndAlso t.ToString().IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0 Then
-                    result.Add(If(pv Is Nothing, item, pv.GetValue(item)))
-                End If
+                result.Add(New KeyValuePair(Of Object, String)(If(pv Is Nothing, item, pv.GetValue(item)), If(t Is Nothing OrElse TypeOf t Is DBNull, "", t.ToString())))
             Next
             Return result
+        End Function
+
+        ''' <summary>The value whose text (in the value list or drop-down editor) is the given text; False when none.</summary>
+        Function LookupValue(editor As Object, text As String, ByRef value As Object) As Boolean
+            For Each it As KeyValuePair(Of Object, String) In LookupItems(editor)
+                If String.Equals(it.Value, text, StringComparison.CurrentCultureIgnoreCase) Then value = it.Key : Return True
+            Next
+            Return False
+        End Function
+
+        ''' <summary>The values whose text contains the given text (for filtering a looked-up column).</summary>
+        Function LookupValuesContaining(editor As Object, text As String) As List(Of Object)
+            Return LookupItems(editor).Where(Function(it) it.Value.IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0).Select(Function(it) it.Key).ToList()
         End Function
 
         ''' <summary>The value of the given type for a typed text (current culture; empty text gives DBNull).</summary>

@@ -201,7 +201,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If col.DataType Is GetType(Boolean) AndAlso col.Lookup Is Nothing Then
                     dc = New DataGridViewCheckBoxColumn()
                 Else
-                    dc = New DataGridViewTextBoxColumn()
+                    dc = New DataGridViewColumn(If(col.Lookup Is Nothing, New GridTextCell(), DirectCast(New GridLookupCell(), DataGridViewCell)))
                 End If
                 dc.DataPropertyName = col.Key
                 dc.Name = col.Key
@@ -282,9 +282,15 @@ Namespace Infragistics.Win.UltraWinGrid
             _footer.Invalidate()
         End Sub
 
+        ''' <summary>A row the user leaves by a mouse click is committed while the DataGridView still moves to the clicked
+        ''' cell: AfterRowUpdate then follows the click, as its handler may bind the grid anew.</summary>
         Private Sub Table_RowChanged(sender As Object, e As DataRowChangeEventArgs) Handles _table.RowChanged
-            If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change Then Return
-            If _pending.Remove(e.Row) Then RaiseRowUpdate(e.Row)
+            If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change OrElse Not _pending.Remove(e.Row) Then Return
+            If Control.MouseButtons <> MouseButtons.None AndAlso IsHandleCreated Then
+                BeginInvoke(New Action(Of Object)(AddressOf RaiseRowUpdate), e.Row)
+            Else
+                RaiseRowUpdate(e.Row)
+            End If
         End Sub
 
         Private Sub RaiseRowUpdate(key As Object)
@@ -468,16 +474,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim row As UltraGridRow = RowAt(e.RowIndex)
             Dim col As UltraGridColumn = ColumnOf(View, e.ColumnIndex)
             If row IsNot Nothing AndAlso col IsNot Nothing AndAlso row.Cells(col).ActivationIfSet <> Activation.AllowEdit Then e.Cancel = True
-        End Sub
-
-        Private Sub View_CellParsing(sender As Object, e As DataGridViewCellParsingEventArgs) Handles View.CellParsing
-            Dim col As UltraGridColumn = ColumnOf(View, e.ColumnIndex)
-            If col Is Nothing OrElse TypeOf e.Value IsNot String Then Return
-            Try
-                e.Value = col.ParseValue(CStr(e.Value))
-                e.ParsingApplied = True
-            Catch ex As Exception
-            End Try
         End Sub
 
         Private Sub View_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles View.DataError
