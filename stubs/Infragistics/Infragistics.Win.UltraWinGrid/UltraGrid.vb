@@ -65,6 +65,7 @@ Namespace Infragistics.Win.UltraWinGrid
             _footer.Height = 22
             _footer.Visible = False
             _footer.BackColor = SystemColors.Control
+            _hScroll = View.Controls.OfType(Of HScrollBar)().FirstOrDefault()
             Controls.Add(View)
             Controls.Add(_filterView)
             Controls.Add(_footer)
@@ -393,8 +394,11 @@ Namespace Infragistics.Win.UltraWinGrid
                             vis(i).Width = Math.Max(vis(i).MinimumWidth, CInt(avail * weights(i) / total))
                         Next
                     Else
+                        ' The last column grows into free room but keeps its own width (set, else 100) where there is none.
                         Dim others As Integer = vis.Take(vis.Count - 1).Sum(Function(c) c.Width)
-                        vis(vis.Count - 1).Width = Math.Max(vis(vis.Count - 1).MinimumWidth, avail - others)
+                        Dim lastCol As UltraGridColumn = TryCast(vis(vis.Count - 1).Tag, UltraGridColumn)
+                        Dim own As Integer = If(lastCol IsNot Nothing AndAlso lastCol.WidthSet, Clamp(lastCol, lastCol.Width), 100)
+                        vis(vis.Count - 1).Width = Math.Max(Math.Max(vis(vis.Count - 1).MinimumWidth, own), avail - others)
                     End If
                 Finally
                     _fitting = False
@@ -911,6 +915,59 @@ Namespace Infragistics.Win.UltraWinGrid
             menu.Items.Add("Nach '" & col.Header.Caption & "' gruppieren", Nothing, Sub() sorted.Add(col, False, True))
             menu.Items.Add("Gruppierung aufheben", Nothing, Sub() sorted.Clear()).Enabled = sorted.GroupByKey IsNot Nothing
             menu.Show(View, View.PointToClient(Cursor.Position))
+        End Sub
+
+#End Region
+
+#Region "Horizontal scrolling"
+
+        ' Mono's DataGridView counts hidden columns when it scrolls sideways and stops short of the last columns. After it
+        ' has scrolled or moved, the grid shows the columns from the one at the scroll bar's position, as far as the last
+        ' column, and the current cell's column.
+        Private Shared ReadOnly FirstColumnField As Reflection.FieldInfo = GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private WithEvents _hScroll As HScrollBar
+        Private _showQueued, _showCurrent As Boolean
+
+        Private Sub View_CurrentCellShown(sender As Object, e As EventArgs) Handles View.CurrentCellChanged
+            _showCurrent = True
+            QueueShowColumns(sender, e)
+        End Sub
+
+        Private Sub QueueShowColumns(sender As Object, e As EventArgs) Handles _hScroll.ValueChanged, View.SizeChanged, View.DataBindingComplete, View.ColumnWidthChanged
+            If FirstColumnField Is Nothing OrElse _showQueued OrElse Not IsHandleCreated Then Return
+            _showQueued = True
+            BeginInvoke(New MethodInvoker(AddressOf ShowColumns))
+        End Sub
+
+        Private Sub ShowColumns()
+            _showQueued = False
+            Dim cols As List(Of DataGridViewColumn) = View.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+            If cols.Count = 0 Then Return
+            Dim room As Integer = View.ClientSize.Width - If(View.RowHeadersVisible, View.RowHeadersWidth, 0)
+            Dim vs As VScrollBar = View.Controls.OfType(Of VScrollBar)().FirstOrDefault()
+            If vs IsNot Nothing AndAlso vs.Visible Then room -= vs.Width
+            ' The first column from which on the rest fits, the column at the scroll position, then the current cell's.
+            Dim last As Integer = cols.Count - 1, width As Integer = cols(last).Width
+            While last > 0 AndAlso width + cols(last - 1).Width <= room
+                last -= 1 : width += cols(last).Width
+            End While
+            Dim first As Integer = 0, x As Integer = 0
+            While first < last AndAlso _hScroll.Visible AndAlso _hScroll.Value >= x + cols(first).Width
+                x += cols(first).Width : first += 1
+            End While
+            Dim cur As Integer = If(View.CurrentCell Is Nothing OrElse Not _showCurrent, -1, cols.IndexOf(View.Columns(View.CurrentCell.ColumnIndex)))
+            _showCurrent = False
+            If cur >= 0 AndAlso cur < first Then first = cur
+            While cur > first AndAlso cols.Skip(first).Take(cur - first + 1).Sum(Function(c) c.Width) > room
+                first += 1
+            End While
+            Dim index As Integer = If(first = 0, 0, cols(first).DisplayIndex)
+            For Each g As DataGridView In {View, _filterView}
+                If CInt(FirstColumnField.GetValue(g)) <> index Then FirstColumnField.SetValue(g, index) : g.Invalidate()
+            Next
+            _footer.Invalidate()
+            Dim start As Integer = cols.Take(first).Sum(Function(c) c.Width)
+            If _hScroll.Visible AndAlso _hScroll.Value <> start AndAlso start <= _hScroll.Maximum Then _hScroll.Value = start
         End Sub
 
 #End Region
