@@ -376,11 +376,16 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private _fitting As Boolean
 
+        ''' <summary>The shown columns in their order (Mono's GetFirstColumn finds none of them).</summary>
+        Private Function ShownColumns() As List(Of DataGridViewColumn)
+            Return View.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+        End Function
+
         ''' <summary>Fits the shown columns into the width: all of them by their widths (ResizeAllColumns) or the last one (ExtendLastColumn).</summary>
         Private Sub ApplyAutoFit()
             If View.Columns.Count = 0 OrElse _fitting Then Return
             Dim fit As AutoFitStyle = _layout.AutoFitStyle
-            Dim vis As List(Of DataGridViewColumn) = View.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim vis As List(Of DataGridViewColumn) = ShownColumns()
             Dim avail As Integer = View.ClientSize.Width - If(View.RowHeadersVisible, View.RowHeadersWidth, 0) - 2
             Dim vs As VScrollBar = View.Controls.OfType(Of VScrollBar)().FirstOrDefault()
             If vs IsNot Nothing AndAlso vs.Visible Then avail -= vs.Width
@@ -559,7 +564,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If a IsNot Nothing AndAlso IndexOfRow(a) >= 0 Then
                 _active = a
                 Dim i As Integer = IndexOfRow(a)
-                Dim dc As DataGridViewColumn = View.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                Dim dc As DataGridViewColumn = ShownColumns().FirstOrDefault()
                 If dc IsNot Nothing AndAlso i < View.Rows.Count Then
                     _moving = True
                     Try
@@ -608,7 +613,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     ClearViewCurrent()
                 Else
                     Dim i As Integer = IndexOfRow(row)
-                    Dim dc As DataGridViewColumn = View.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                    Dim dc As DataGridViewColumn = ShownColumns().FirstOrDefault()
                     If i < View.Rows.Count AndAlso dc IsNot Nothing AndAlso (View.CurrentCell Is Nothing OrElse View.CurrentCell.RowIndex <> i) Then
                         Try
                             View.CurrentCell = View.Rows(i).Cells(dc.Index)
@@ -941,7 +946,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub ShowColumns()
             _showQueued = False
-            Dim cols As List(Of DataGridViewColumn) = View.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim cols As List(Of DataGridViewColumn) = ShownColumns()
             If cols.Count = 0 Then Return
             Dim room As Integer = View.ClientSize.Width - If(View.RowHeadersVisible, View.RowHeadersWidth, 0)
             Dim vs As VScrollBar = View.Controls.OfType(Of VScrollBar)().FirstOrDefault()
