@@ -82,6 +82,46 @@ Public Class MasterDataTests
         End Using
     End Sub
 
+    ''' <summary>Enters a cell of the active row as the user does: types the text, or picks it from the cell's drop-down.</summary>
+    Private Shared Sub EnterCell(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal Key As String, ByVal Text As String, Optional ByVal Pick As Boolean = False)
+        Dim view = grid.Controls.OfType(Of DataGridView).First
+        view.CurrentCell = view.CurrentRow.Cells(Key)
+        view.BeginEdit(True)
+        Dim combo = TryCast(view.EditingControl, ComboBox)
+        If Pick Then combo.SelectedIndex = combo.Items.IndexOf(Text) Else view.EditingControl.Text = Text
+        Assert.True(view.EndEdit())
+    End Sub
+
+    ''' <summary>"Aktiv" typed as its shown text "Ja", and a booking template's account and cost centre picked from
+    ''' their drop-downs, store the values behind the texts.</summary>
+    <Fact>
+    Public Sub DropDownCellsStoreTheValueOfTheTypedOrPickedText()
+        Using db As New ProgramDatabase
+            AddRow(OpenMasterData("CC"), "Nummer", "100", "Bezeichnung", "Laden")
+            STG.MainForm.OpenMasterData("SK")
+            Dim grid = STG.MasterData.UltraGrid1
+            MessageBoxAnswerer.ClickTool(STG.MasterData, "Neu")
+            EnterCell(grid, "Konto", "4910")
+            EnterCell(grid, "Bezeichnung", "Porto")
+            EnterCell(grid, "aktiv", "Ja")
+            grid.ActiveRow.Update()
+            Assert.Equal(1, CInt(Stored("select count(*) from StmKasseSK where aktiv<>0")))
+            Assert.Equal(1, CType(STG.MainForm.SK.DataSource, DataView).Count)
+            STG.MainForm.OpenMasterData("TMPLB")
+            grid = STG.MasterData.UltraGrid1
+            MessageBoxAnswerer.ClickTool(STG.MasterData, "Neu")
+            EnterCell(grid, "Buchungstext", "Briefmarken")
+            EnterCell(grid, "Konto", "4910 Porto", True)
+            EnterCell(grid, "KS", "100 Laden", True)
+            grid.ActiveRow.Update()
+            Assert.Equal(Stored("select ID from StmKasseSK"), Stored("select Konto from TemplateKasse"))
+            Assert.Equal("100", STG.cdCashBox.getExecuteString("select KS from TemplateKasse"))
+            Assert.Equal("4910 Porto", grid.ActiveRow.Cells("Konto").Text)
+            Assert.Empty(db.Answerer.Messages)
+            CloseAll()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CostCentresAddedChangedAndDeletedShowInTheCostCentreCombo()
         Using db As New ProgramDatabase
