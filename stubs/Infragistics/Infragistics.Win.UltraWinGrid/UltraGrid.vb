@@ -192,6 +192,7 @@ Namespace Infragistics.Win.UltraWinGrid
             _rowCache.Clear() : _pending.Clear() : _selOrder.Clear()
             _active = Nothing
             _blockAuto = False
+            _keyMove = True
         End Sub
 
         Private Sub BuildColumns()
@@ -670,6 +671,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub View_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles View.PreviewKeyDown
             _blockAuto = False
+            _keyMove = True
         End Sub
 
         Private Sub SyncSelection()
@@ -833,6 +835,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub View_KeyUp(sender As Object, e As KeyEventArgs) Handles View.KeyUp
+            _keyMove = False
             OnKeyUp(e)
         End Sub
 
@@ -903,6 +906,20 @@ Namespace Infragistics.Win.UltraWinGrid
             MarkGroups()
         End Sub
 
+        ''' <summary>Mono draws a cell's text in the middle of the row, padding or not: the first row of a group draws its
+        ''' texts below the room of the caption itself.</summary>
+        Private Sub View_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles View.CellPainting
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not _groups.ContainsKey(e.RowIndex) Then Return
+            e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+            Dim top As Integer = View.RowTemplate.Height
+            Dim area As New Rectangle(e.CellBounds.X + 2, e.CellBounds.Y + top, e.CellBounds.Width - 4, e.CellBounds.Height - top)
+            Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
+            Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or
+                If(e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleRight, TextFormatFlags.Right, If(e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter, TextFormatFlags.HorizontalCenter, TextFormatFlags.Left))
+            TextRenderer.DrawText(e.Graphics, Convert.ToString(e.FormattedValue), e.CellStyle.Font, area, If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), flags)
+            e.Handled = True
+        End Sub
+
         Private Sub View_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles View.RowPostPaint
             Dim caption As String = Nothing
             If Not _groups.TryGetValue(e.RowIndex, caption) Then Return
@@ -928,13 +945,13 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ' Mono's DataGridView counts hidden columns when it scrolls sideways and stops short of the last columns. After it
         ' has scrolled or moved, the grid shows the columns from the one at the scroll bar's position, as far as the last
-        ' column, and the current cell's column.
+        ' column, and the column of a current cell the user moved to by key.
         Private Shared ReadOnly FirstColumnField As Reflection.FieldInfo = GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Private WithEvents _hScroll As HScrollBar
-        Private _showQueued, _showCurrent As Boolean
+        Private _showQueued, _showCurrent, _keyMove As Boolean
 
         Private Sub View_CurrentCellShown(sender As Object, e As EventArgs) Handles View.CurrentCellChanged
-            _showCurrent = True
+            _showCurrent = _showCurrent OrElse _keyMove
             QueueShowColumns(sender, e)
         End Sub
 
