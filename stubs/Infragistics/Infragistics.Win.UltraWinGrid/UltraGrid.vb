@@ -587,9 +587,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
+        ''' <summary>Commits the rows edited so far (AfterRowUpdate may bind the grid anew), then adds a row to the bound list.</summary>
         Friend Function AddNewRow() As UltraGridRow
+            UpdateData()
             If _bindingList Is Nothing OrElse Not _bindingList.AllowNew Then Throw New InvalidOperationException("Die Tabelle erlaubt keine neuen Zeilen.")
-            View.EndEdit()
             Dim item As Object = _bindingList.AddNew()
             Dim r As UltraGridRow = RowFor(item)
             _pending.Add(GridData.ItemKey(item))
