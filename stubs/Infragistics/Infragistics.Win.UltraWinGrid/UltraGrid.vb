@@ -192,7 +192,6 @@ Namespace Infragistics.Win.UltraWinGrid
             _rowCache.Clear() : _pending.Clear() : _selOrder.Clear()
             _active = Nothing
             _blockAuto = False
-            _keyMove = True
         End Sub
 
         Private Sub BuildColumns()
@@ -661,6 +660,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf ClearViewCurrentNow))
                 Return
             End If
+            If Control.MouseButtons <> MouseButtons.None OrElse _keyMove Then LeaveRow(_active)
             _active = r
             _inCellChanged = True
             Try
@@ -670,9 +670,24 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
         End Sub
 
+        ''' <summary>Mono writes an edited cell of a row that is not in edit straight into its DataRow, before CellValueChanged:
+        ''' the AfterRowUpdate of such a row follows when the user leaves it by mouse or key.</summary>
+        Private Sub LeaveRow(row As UltraGridRow)
+            Dim drv As DataRowView = If(row Is Nothing, Nothing, TryCast(row.ListObject, DataRowView))
+            If drv Is Nothing OrElse drv.IsEdit OrElse drv.IsNew OrElse Not IsHandleCreated OrElse Not _pending.Remove(drv.Row) Then Return
+            BeginInvoke(New Action(Of Object)(AddressOf RaiseRowUpdate), drv.Row)
+        End Sub
+
         Private Sub View_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles View.PreviewKeyDown
             _blockAuto = False
+            ' Set while the DataGridView handles the key (it moves the current cell on it).
             _keyMove = True
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() _keyMove = False))
+        End Sub
+
+        Private Sub View_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles View.EditingControlShowing
+            RemoveHandler e.Control.PreviewKeyDown, AddressOf View_PreviewKeyDown
+            AddHandler e.Control.PreviewKeyDown, AddressOf View_PreviewKeyDown
         End Sub
 
         Private Sub SyncSelection()
@@ -836,7 +851,6 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub View_KeyUp(sender As Object, e As KeyEventArgs) Handles View.KeyUp
-            _keyMove = False
             OnKeyUp(e)
         End Sub
 
