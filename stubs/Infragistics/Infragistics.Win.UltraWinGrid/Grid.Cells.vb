@@ -43,6 +43,16 @@ Namespace Infragistics.Win.UltraWinGrid
             cb.Items.AddRange(GridData.LookupItems(col.Lookup).Select(Function(it) CObj(it.Value)).ToArray())
             cb.Text = Convert.ToString(initialFormattedValue)
         End Sub
+
+        ''' <summary>A click on the button drops the list down at once (Mono's cell does so only when it is being edited).</summary>
+        Protected Overrides Sub OnMouseDown(e As DataGridViewCellMouseEventArgs)
+            If Not [ReadOnly] AndAlso Not IsInEditMode AndAlso e.X >= Size.Width - 20 AndAlso DataGridView.CurrentCellAddress = New Point(ColumnIndex, RowIndex) AndAlso
+                DataGridView.BeginEdit(False) AndAlso TypeOf DataGridView.EditingControl Is ComboBox Then
+                DirectCast(DataGridView.EditingControl, ComboBox).DroppedDown = True
+            Else
+                MyBase.OnMouseDown(e)
+            End If
+        End Sub
     End Class
 
 End Namespace
