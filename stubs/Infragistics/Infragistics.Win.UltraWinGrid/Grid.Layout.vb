@@ -615,7 +615,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _cellClick = value : Changed()
             End Set
         End Property
-        ''' <summary>An UltraDropDown or UltraCombo whose display text is shown for the value; other editors are kept only.</summary>
+        ''' <summary>An UltraDropDown or UltraCombo whose display text is shown for the value and whose texts the cell drops down; other editors are kept only.</summary>
         Public Property EditorComponent As Object
             Get
                 Return _editor
@@ -624,7 +624,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _editor = value : Changed()
             End Set
         End Property
-        ''' <summary>A value list whose text is shown for the value.</summary>
+        ''' <summary>A value list whose text is shown for the value and whose texts the cell drops down.</summary>
         Public Property ValueList As Object
             Get
                 Return _valueList

@@ -601,7 +601,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Active row, selection, scrolling"
 
-        Private _inCellChanged, _blockAuto As Boolean
+        Private _inCellChanged, _blockAuto, _keyMove As Boolean
 
         Private Sub SetActive(row As UltraGridRow)
             If row IsNot Nothing AndAlso IndexOfRow(row) < 0 Then Return
@@ -963,7 +963,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ' column, and the column of a current cell the user moved to by key.
         Private Shared ReadOnly FirstColumnField As Reflection.FieldInfo = GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Private WithEvents _hScroll As HScrollBar
-        Private _showQueued, _showCurrent, _keyMove As Boolean
+        Private _showQueued, _showCurrent As Boolean
 
         Private Sub View_CurrentCellShown(sender As Object, e As EventArgs) Handles View.CurrentCellChanged
             _showCurrent = _showCurrent OrElse _keyMove
