@@ -65,6 +65,7 @@ Namespace Infragistics.Win.UltraWinGrid
             _footer.Height = 22
             _footer.Visible = False
             _footer.BackColor = SystemColors.Control
+            _hScroll = View.Controls.OfType(Of HScrollBar)().FirstOrDefault()
             Controls.Add(View)
             Controls.Add(_filterView)
             Controls.Add(_footer)
@@ -201,7 +202,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If col.DataType Is GetType(Boolean) AndAlso col.Lookup Is Nothing Then
                     dc = New DataGridViewCheckBoxColumn()
                 Else
-                    dc = New DataGridViewTextBoxColumn()
+                    dc = New DataGridViewColumn(If(col.Lookup Is Nothing, New GridTextCell(), DirectCast(New GridLookupCell(), DataGridViewCell)))
                 End If
                 dc.DataPropertyName = col.Key
                 dc.Name = col.Key
@@ -282,9 +283,15 @@ Namespace Infragistics.Win.UltraWinGrid
             _footer.Invalidate()
         End Sub
 
+        ''' <summary>A row the user leaves by a mouse click is committed while the DataGridView still moves to the clicked
+        ''' cell: AfterRowUpdate then follows the click, as its handler may bind the grid anew.</summary>
         Private Sub Table_RowChanged(sender As Object, e As DataRowChangeEventArgs) Handles _table.RowChanged
-            If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change Then Return
-            If _pending.Remove(e.Row) Then RaiseRowUpdate(e.Row)
+            If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change OrElse Not _pending.Remove(e.Row) Then Return
+            If Control.MouseButtons <> MouseButtons.None AndAlso IsHandleCreated Then
+                BeginInvoke(New Action(Of Object)(AddressOf RaiseRowUpdate), e.Row)
+            Else
+                RaiseRowUpdate(e.Row)
+            End If
         End Sub
 
         Private Sub RaiseRowUpdate(key As Object)
@@ -369,11 +376,16 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private _fitting As Boolean
 
+        ''' <summary>The shown columns in their order (Mono's GetFirstColumn finds none of them).</summary>
+        Private Function ShownColumns() As List(Of DataGridViewColumn)
+            Return View.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+        End Function
+
         ''' <summary>Fits the shown columns into the width: all of them by their widths (ResizeAllColumns) or the last one (ExtendLastColumn).</summary>
         Private Sub ApplyAutoFit()
             If View.Columns.Count = 0 OrElse _fitting Then Return
             Dim fit As AutoFitStyle = _layout.AutoFitStyle
-            Dim vis As List(Of DataGridViewColumn) = View.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim vis As List(Of DataGridViewColumn) = ShownColumns()
             Dim avail As Integer = View.ClientSize.Width - If(View.RowHeadersVisible, View.RowHeadersWidth, 0) - 2
             Dim vs As VScrollBar = View.Controls.OfType(Of VScrollBar)().FirstOrDefault()
             If vs IsNot Nothing AndAlso vs.Visible Then avail -= vs.Width
@@ -387,8 +399,11 @@ Namespace Infragistics.Win.UltraWinGrid
                             vis(i).Width = Math.Max(vis(i).MinimumWidth, CInt(avail * weights(i) / total))
                         Next
                     Else
+                        ' The last column grows into free room but keeps its own width (set, else 100) where there is none.
                         Dim others As Integer = vis.Take(vis.Count - 1).Sum(Function(c) c.Width)
-                        vis(vis.Count - 1).Width = Math.Max(vis(vis.Count - 1).MinimumWidth, avail - others)
+                        Dim lastCol As UltraGridColumn = TryCast(vis(vis.Count - 1).Tag, UltraGridColumn)
+                        Dim own As Integer = If(lastCol IsNot Nothing AndAlso lastCol.WidthSet, Clamp(lastCol, lastCol.Width), 100)
+                        vis(vis.Count - 1).Width = Math.Max(Math.Max(vis(vis.Count - 1).MinimumWidth, own), avail - others)
                     End If
                 Finally
                     _fitting = False
@@ -470,16 +485,6 @@ Namespace Infragistics.Win.UltraWinGrid
             If row IsNot Nothing AndAlso col IsNot Nothing AndAlso row.Cells(col).ActivationIfSet <> Activation.AllowEdit Then e.Cancel = True
         End Sub
 
-        Private Sub View_CellParsing(sender As Object, e As DataGridViewCellParsingEventArgs) Handles View.CellParsing
-            Dim col As UltraGridColumn = ColumnOf(View, e.ColumnIndex)
-            If col Is Nothing OrElse TypeOf e.Value IsNot String Then Return
-            Try
-                e.Value = col.ParseValue(CStr(e.Value))
-                e.ParsingApplied = True
-            Catch ex As Exception
-            End Try
-        End Sub
-
         Private Sub View_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles View.DataError
             e.ThrowException = False
             If (e.Context And DataGridViewDataErrorContexts.Display) = 0 AndAlso e.Exception IsNot Nothing Then
@@ -559,7 +564,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If a IsNot Nothing AndAlso IndexOfRow(a) >= 0 Then
                 _active = a
                 Dim i As Integer = IndexOfRow(a)
-                Dim dc As DataGridViewColumn = View.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                Dim dc As DataGridViewColumn = ShownColumns().FirstOrDefault()
                 If dc IsNot Nothing AndAlso i < View.Rows.Count Then
                     _moving = True
                     Try
@@ -581,9 +586,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
+        ''' <summary>Commits the rows edited so far (AfterRowUpdate may bind the grid anew), then adds a row to the bound list.</summary>
         Friend Function AddNewRow() As UltraGridRow
+            UpdateData()
             If _bindingList Is Nothing OrElse Not _bindingList.AllowNew Then Throw New InvalidOperationException("Die Tabelle erlaubt keine neuen Zeilen.")
-            View.EndEdit()
             Dim item As Object = _bindingList.AddNew()
             Dim r As UltraGridRow = RowFor(item)
             _pending.Add(GridData.ItemKey(item))
@@ -595,7 +601,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Active row, selection, scrolling"
 
-        Private _inCellChanged, _blockAuto As Boolean
+        Private _inCellChanged, _blockAuto, _keyMove As Boolean
 
         Private Sub SetActive(row As UltraGridRow)
             If row IsNot Nothing AndAlso IndexOfRow(row) < 0 Then Return
@@ -608,7 +614,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     ClearViewCurrent()
                 Else
                     Dim i As Integer = IndexOfRow(row)
-                    Dim dc As DataGridViewColumn = View.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                    Dim dc As DataGridViewColumn = ShownColumns().FirstOrDefault()
                     If i < View.Rows.Count AndAlso dc IsNot Nothing AndAlso (View.CurrentCell Is Nothing OrElse View.CurrentCell.RowIndex <> i) Then
                         Try
                             View.CurrentCell = View.Rows(i).Cells(dc.Index)
@@ -654,6 +660,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf ClearViewCurrentNow))
                 Return
             End If
+            If Control.MouseButtons <> MouseButtons.None OrElse _keyMove Then LeaveRow(_active)
             _active = r
             _inCellChanged = True
             Try
@@ -663,8 +670,24 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
         End Sub
 
+        ''' <summary>Mono writes an edited cell of a row that is not in edit straight into its DataRow, before CellValueChanged:
+        ''' the AfterRowUpdate of such a row follows when the user leaves it by mouse or key.</summary>
+        Private Sub LeaveRow(row As UltraGridRow)
+            Dim drv As DataRowView = If(row Is Nothing, Nothing, TryCast(row.ListObject, DataRowView))
+            If drv Is Nothing OrElse drv.IsEdit OrElse drv.IsNew OrElse Not IsHandleCreated OrElse Not _pending.Remove(drv.Row) Then Return
+            BeginInvoke(New Action(Of Object)(AddressOf RaiseRowUpdate), drv.Row)
+        End Sub
+
         Private Sub View_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles View.PreviewKeyDown
             _blockAuto = False
+            ' Set while the DataGridView handles the key (it moves the current cell on it).
+            _keyMove = True
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() _keyMove = False))
+        End Sub
+
+        Private Sub View_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles View.EditingControlShowing
+            RemoveHandler e.Control.PreviewKeyDown, AddressOf View_PreviewKeyDown
+            AddHandler e.Control.PreviewKeyDown, AddressOf View_PreviewKeyDown
         End Sub
 
         Private Sub SyncSelection()
@@ -898,6 +921,20 @@ Namespace Infragistics.Win.UltraWinGrid
             MarkGroups()
         End Sub
 
+        ''' <summary>Mono draws a cell's text in the middle of the row, padding or not: the first row of a group draws its
+        ''' texts below the room of the caption itself.</summary>
+        Private Sub View_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles View.CellPainting
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not _groups.ContainsKey(e.RowIndex) Then Return
+            e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+            Dim top As Integer = View.RowTemplate.Height
+            Dim area As New Rectangle(e.CellBounds.X + 2, e.CellBounds.Y + top, e.CellBounds.Width - 4, e.CellBounds.Height - top)
+            Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
+            Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or
+                If(e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleRight, TextFormatFlags.Right, If(e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter, TextFormatFlags.HorizontalCenter, TextFormatFlags.Left))
+            TextRenderer.DrawText(e.Graphics, Convert.ToString(e.FormattedValue), e.CellStyle.Font, area, If(selected, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor), flags)
+            e.Handled = True
+        End Sub
+
         Private Sub View_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles View.RowPostPaint
             Dim caption As String = Nothing
             If Not _groups.TryGetValue(e.RowIndex, caption) Then Return
@@ -915,6 +952,59 @@ Namespace Infragistics.Win.UltraWinGrid
             menu.Items.Add("Nach '" & col.Header.Caption & "' gruppieren", Nothing, Sub() sorted.Add(col, False, True))
             menu.Items.Add("Gruppierung aufheben", Nothing, Sub() sorted.Clear()).Enabled = sorted.GroupByKey IsNot Nothing
             menu.Show(View, View.PointToClient(Cursor.Position))
+        End Sub
+
+#End Region
+
+#Region "Horizontal scrolling"
+
+        ' Mono's DataGridView counts hidden columns when it scrolls sideways and stops short of the last columns. After it
+        ' has scrolled or moved, the grid shows the columns from the one at the scroll bar's position, as far as the last
+        ' column, and the column of a current cell the user moved to by key.
+        Private Shared ReadOnly FirstColumnField As Reflection.FieldInfo = GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private WithEvents _hScroll As HScrollBar
+        Private _showQueued, _showCurrent As Boolean
+
+        Private Sub View_CurrentCellShown(sender As Object, e As EventArgs) Handles View.CurrentCellChanged
+            _showCurrent = _showCurrent OrElse _keyMove
+            QueueShowColumns(sender, e)
+        End Sub
+
+        Private Sub QueueShowColumns(sender As Object, e As EventArgs) Handles _hScroll.ValueChanged, View.SizeChanged, View.DataBindingComplete, View.ColumnWidthChanged
+            If FirstColumnField Is Nothing OrElse _showQueued OrElse Not IsHandleCreated Then Return
+            _showQueued = True
+            BeginInvoke(New MethodInvoker(AddressOf ShowColumns))
+        End Sub
+
+        Private Sub ShowColumns()
+            _showQueued = False
+            Dim cols As List(Of DataGridViewColumn) = ShownColumns()
+            If cols.Count = 0 Then Return
+            Dim room As Integer = View.ClientSize.Width - If(View.RowHeadersVisible, View.RowHeadersWidth, 0)
+            Dim vs As VScrollBar = View.Controls.OfType(Of VScrollBar)().FirstOrDefault()
+            If vs IsNot Nothing AndAlso vs.Visible Then room -= vs.Width
+            ' The first column from which on the rest fits, the column at the scroll position, then the current cell's.
+            Dim last As Integer = cols.Count - 1, width As Integer = cols(last).Width
+            While last > 0 AndAlso width + cols(last - 1).Width <= room
+                last -= 1 : width += cols(last).Width
+            End While
+            Dim first As Integer = 0, x As Integer = 0
+            While first < last AndAlso _hScroll.Visible AndAlso _hScroll.Value >= x + cols(first).Width
+                x += cols(first).Width : first += 1
+            End While
+            Dim cur As Integer = If(View.CurrentCell Is Nothing OrElse Not _showCurrent, -1, cols.IndexOf(View.Columns(View.CurrentCell.ColumnIndex)))
+            _showCurrent = False
+            If cur >= 0 AndAlso cur < first Then first = cur
+            While cur > first AndAlso cols.Skip(first).Take(cur - first + 1).Sum(Function(c) c.Width) > room
+                first += 1
+            End While
+            Dim index As Integer = If(first = 0, 0, cols(first).DisplayIndex)
+            For Each g As DataGridView In {View, _filterView}
+                If CInt(FirstColumnField.GetValue(g)) <> index Then FirstColumnField.SetValue(g, index) : g.Invalidate()
+            Next
+            _footer.Invalidate()
+            Dim start As Integer = cols.Take(first).Sum(Function(c) c.Width)
+            If _hScroll.Visible AndAlso _hScroll.Value <> start AndAlso start <= _hScroll.Maximum Then _hScroll.Value = start
         End Sub
 
 #End Region
