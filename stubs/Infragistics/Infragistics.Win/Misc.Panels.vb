@@ -247,14 +247,10 @@ Namespace Infragistics.Win.Misc
             Invalidate(True)
         End Sub
 
-        ''' <summary>The size that shows all controls of the client area.</summary>
+        ''' <summary>The size that shows all controls of the client area, as its layout measures it: that counts the
+        ''' controls set visible also while a hidden parent (a closed popup) hides them.</summary>
         Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
-            Dim w As Integer = 0, h As Integer = 0
-            For Each c As Control In _clientArea.Controls
-                If Not c.Visible OrElse c.Dock = DockStyle.Fill Then Continue For
-                w = Math.Max(w, c.Right + c.Margin.Right) : h = Math.Max(h, c.Bottom + c.Margin.Bottom)
-            Next
-            Return New Size(w + _clientArea.Padding.Right + MyBase.Padding.Horizontal, h + _clientArea.Padding.Bottom + MyBase.Padding.Vertical)
+            Return Size.Add(_clientArea.GetPreferredSize(Size.Empty), MyBase.Padding.Size)
         End Function
 
         ''' <summary>With AutoSize, takes the size that shows all controls of the client area.</summary>
@@ -264,6 +260,9 @@ Namespace Infragistics.Win.Misc
             Try
                 Dim s As Size = GetPreferredSize(Size.Empty)
                 If AutoSizeMode = AutoSizeMode.GrowOnly Then s = New Size(Math.Max(s.Width, Width), Math.Max(s.Height, Height))
+                ' A docked panel keeps the length its dock gives it.
+                If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then s.Width = Width
+                If Dock = DockStyle.Left OrElse Dock = DockStyle.Right Then s.Height = Height
                 If s.Width > 0 AndAlso s.Height > 0 Then Size = s
             Finally
                 _fitting = False
