@@ -403,11 +403,15 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim host As ToolStripControlHost = TryCast(If(dd.DropDown.Items.Count > 0, dd.DropDown.Items(0), Nothing), ToolStripControlHost)
             If host Is Nothing OrElse host.Control IsNot c OrElse c.Parent IsNot dd.DropDown Then
                 dd.DropDown.Items.Clear()
+                ' The drop-down is a window of its own: bound lists in the control need a binding context of it.
+                If dd.DropDown.BindingContext Is Nothing Then dd.DropDown.BindingContext = New BindingContext
                 If c.Parent IsNot Nothing Then c.Parent.Controls.Remove(c)
                 host = New ToolStripControlHost(c) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
                 dd.DropDown.Items.Add(host)
             End If
             c.Visible = True
+            ' The control fills the drop-down from its corner, not at its place in the form's designer.
+            c.Location = Point.Empty
             host.Size = c.Size
         End Sub
 
