@@ -197,6 +197,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                 AddHandler strip.MouseUp, AddressOf Strip_MouseUp
                 ' The strip finds its height once it has a handle and font: the dock area follows it.
                 AddHandler strip.SizeChanged, Sub(s, e) TryCast(strip.Parent, UltraToolbarsDockArea)?.UpdateExtent()
+                ' Mono lays the tools that come back from the overflow out in the overflow once more after the strip
+                ' placed them (then they are drawn over the first tools): the strip's layout places them again.
+                AddHandler strip.LayoutCompleted, Sub(s, e) strip.LayoutEngine.Layout(strip, New LayoutEventArgs(strip, Nothing))
                 bar.Strip = strip
             End If
             bar.Strip.Tag = bar
