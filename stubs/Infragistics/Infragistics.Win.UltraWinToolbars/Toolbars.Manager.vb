@@ -19,6 +19,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private ReadOnly _contextMenus As New Dictionary(Of Control, ContextMenuStrip)
         Private _popupMenu As ContextMenuStrip
         Private _popupKey As String
+        Private _openPopup As ToolStripDropDownItem
+        Private _formsAtOpen As Form()
 
         ''' <summary>A tool was clicked (e.Tool is the root tool; a state button has already changed Checked).</summary>
         Public Event ToolClick As EventHandler(Of ToolClickEventArgs)
@@ -393,7 +395,24 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim instance As ToolBase = TryCast(dd.Tag, ToolBase)
             If instance Is Nothing Then Return
             RaiseEvent BeforeToolDropdown(Me, New BeforeToolDropdownEventArgs(instance.RootTool))
-            If TypeOf instance.RootTool Is PopupControlContainerTool Then HostPopupControl(dd)
+            If TypeOf instance.RootTool Is PopupControlContainerTool Then
+                HostPopupControl(dd)
+                _openPopup = dd
+                _formsAtOpen = Application.OpenForms.Cast(Of Form).ToArray()
+                RemoveHandler Application.Idle, AddressOf Popup_Idle
+                AddHandler Application.Idle, AddressOf Popup_Idle
+            End If
+        End Sub
+
+        ''' <summary>A window that opens (from a button of the popup) takes the focus: the popup closes and gives up the
+        ''' keyboard. Mono learns of that focus change from a window manager, which Xvfb lacks, so it is told here.</summary>
+        Private Sub Popup_Idle(sender As Object, e As EventArgs)
+            Dim opened As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not _formsAtOpen.Contains(f))
+            If opened Is Nothing AndAlso _openPopup.DropDown.Visible Then Return
+            RemoveHandler Application.Idle, AddressOf Popup_Idle
+            If opened Is Nothing Then Return
+            Dim focusChanged As MethodInfo = GetType(ToolStripManager).GetMethod("FireAppFocusChanged", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(Form)}, Nothing)
+            If focusChanged IsNot Nothing Then focusChanged.Invoke(Nothing, {opened}) Else _openPopup.HideDropDown()
         End Sub
 
         ''' <summary>Puts the control of a popup control container tool into the item's drop-down.</summary>
