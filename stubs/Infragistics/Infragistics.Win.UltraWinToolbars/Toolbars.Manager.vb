@@ -21,6 +21,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private _popupKey As String
         Private _openPopup As ToolStripDropDownItem
         Private _formsAtOpen As Form()
+        Private ReadOnly _popupDropDowns As New List(Of ToolStripDropDown)
 
         ''' <summary>A tool was clicked (e.Tool is the root tool; a state button has already changed Checked).</summary>
         Public Event ToolClick As EventHandler(Of ToolClickEventArgs)
@@ -64,6 +65,17 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If value IsNot Nothing Then AddHandler value.HandleCreated, AddressOf Container_HandleCreated
             End Set
         End Property
+
+        ''' <summary>The drop-downs of popup controls are windows of their own, outside the form: they go with the manager.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                For Each d As ToolStripDropDown In _popupDropDowns
+                    d.Dispose()
+                Next
+                _popupDropDowns.Clear()
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initializing = True
@@ -258,6 +270,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                     path.Remove(root.Key)
                 Else
                     dd.DropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
+                    _popupDropDowns.Add(dd.DropDown)
                     dd.Tag = instance
                     HostPopupControl(dd)
                 End If
