@@ -125,6 +125,50 @@ Public Class CashJournalTests
     End Sub
 
     <Fact>
+    Public Sub SecondCashBoxOpensFromTheStartMenuAndTakesABooking()
+        Using db As New ProgramDatabase
+            STG.cdCashBox.executeCommand("insert into vzcbx (Bezeichnung, ivalue) values ('Kassenbuch 2', 0)")
+            STG.cdCashBox.AddCasBoxTable(2)
+            STG.cdCashBox = New clsDataCashBox
+            Dim main As Kasse = OpenMain()
+            Dim start = MessageBoxAnswerer.OpenTool(main, "popApplication")
+            MessageBoxAnswerer.Click(main.modCBX)
+            ' The user clicks the second cash box in the list the popup shows.
+            Dim list = main.UltraGridCBX.Controls.OfType(Of DataGridView).First(Function(v) v.Visible)
+            Dim cell = list.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).First(Function(c) c.Visible AndAlso "Kassenbuch 2".Equals(c.Value))
+            Assert.True(MessageBoxAnswerer.FullyShown(list))
+            list.CurrentCell = cell
+            start.HideDropDown()
+            Assert.Equal(2L, STG.cdCashBox.SelectedCashBoxID)
+            main.Datum.Value = Today
+            main.Buchungstext.Text = "Handkasse"
+            main.Einnahme.Value = 12.0
+            MessageBoxAnswerer.Click(main.cmdAdd)
+            Assert.Equal(1, CInt(Stored("select count(*) from " & CashBoxTableName(2))))
+            Assert.Equal(0, CInt(Stored("select count(*) from Kasse")))
+            Assert.Equal("12,00", main.MEin.Text)
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UserPopupShowsTheLogInsAndResetsThem()
+        Using db As New ProgramDatabase
+            STG.cdCashBox.executeCommand("insert into KasseUser (uname, cbx) values ('Anna', 1)")
+            Dim main As Kasse = OpenMain()
+            Dim users = MessageBoxAnswerer.OpenTool(main, "UserLog")
+            Assert.Equal("Angemeldete Benutzer dieser Kasse: 2", main.LabelLogHelp.Text)
+            Assert.True(MessageBoxAnswerer.FullyShown(main.LabelLogHelp))
+            Assert.True(MessageBoxAnswerer.FullyShown(main.cmdResetLogIn))
+            MessageBoxAnswerer.Click(main.cmdResetLogIn)
+            Assert.Equal("Angemeldete Benutzer dieser Kasse: 0", main.LabelLogHelp.Text)
+            Assert.Equal(0, STG.cdCashBox.LogInUserCount)
+            users.HideDropDown()
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ColumnToolHidesAndShowsItsColumn()
         Using db As New ProgramDatabase
             ProgramDatabase.Book(Today, 1, 0)

@@ -65,6 +65,25 @@ Public NotInheritable Class MessageBoxAnswerer
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) New Control() {c}.Concat(AllControls(c)))
     End Function
 
+    ''' <summary>The control is visible and whole inside every control it lies in, up to its window (an open popup too).</summary>
+    Public Shared Function FullyShown(ByVal c As Control) As Boolean
+        Dim r As Rectangle = c.RectangleToScreen(c.ClientRectangle)
+        Dim p As Control = c.Parent
+        Do While p IsNot Nothing
+            If Not p.RectangleToScreen(p.ClientRectangle).Contains(r) Then Return False
+            p = p.Parent
+        Loop
+        Return c.Visible AndAlso r.Width > 0 AndAlso r.Height > 0
+    End Function
+
+    ''' <summary>Opens the drop-down of a toolbar or menu tool, found by the tool's key, as a user does.</summary>
+    Public Shared Function OpenTool(ByVal owner As Control, ByVal key As String) As ToolStripDropDownItem
+        Dim item = AllControls(owner).OfType(Of ToolStrip).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).OfType(Of ToolStripDropDownItem).First(Function(i) i.Name = key AndAlso i.Available)
+        item.ShowDropDown()
+        Application.DoEvents()
+        Return item
+    End Function
+
     ''' <summary>Clicks a button as the user does, also one that cannot take the focus.</summary>
     Public Shared Sub Click(ByVal button As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, {EventArgs.Empty})
