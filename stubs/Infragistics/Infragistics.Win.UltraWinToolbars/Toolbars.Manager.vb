@@ -61,20 +61,30 @@ Namespace Infragistics.Win.UltraWinToolbars
             End Get
             Set(value As Control)
                 If _container IsNot Nothing Then RemoveHandler _container.HandleCreated, AddressOf Container_HandleCreated
+                If _container IsNot Nothing Then RemoveHandler _container.Disposed, AddressOf DisposePopups
                 _container = value
                 If value IsNot Nothing Then AddHandler value.HandleCreated, AddressOf Container_HandleCreated
+                If value IsNot Nothing Then AddHandler value.Disposed, AddressOf DisposePopups
             End Set
         End Property
 
-        ''' <summary>The drop-downs of popup controls are windows of their own, outside the form: they go with the manager.</summary>
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then
-                For Each d As ToolStripDropDown In _popupDropDowns
-                    d.Dispose()
-                Next
-                _popupDropDowns.Clear()
-            End If
+            If disposing Then DisposePopups(Me, EventArgs.Empty)
             MyBase.Dispose(disposing)
+        End Sub
+
+        ''' <summary>The drop-downs of popup controls are windows of their own, outside the form: they go with the
+        ''' manager, or with the container (a form need not dispose its components).</summary>
+        Private Sub DisposePopups(sender As Object, e As EventArgs)
+            For Each d As ToolStripDropDown In _popupDropDowns
+                ' Mono's drop-down leaves its items, and their controls, undisposed.
+                For Each host As ToolStripControlHost In d.Items.OfType(Of ToolStripControlHost)().ToArray()
+                    host.Control.Dispose()
+                    host.Dispose()
+                Next
+                d.Dispose()
+            Next
+            _popupDropDowns.Clear()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -423,7 +433,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim opened As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not _formsAtOpen.Contains(f))
             If opened Is Nothing AndAlso _openPopup.DropDown.Visible Then Return
             RemoveHandler Application.Idle, AddressOf Popup_Idle
-            If opened Is Nothing Then Return
+            If opened Is Nothing OrElse Not _openPopup.DropDown.Visible Then Return
             Dim focusChanged As MethodInfo = GetType(ToolStripManager).GetMethod("FireAppFocusChanged", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(Form)}, Nothing)
             If focusChanged IsNot Nothing Then focusChanged.Invoke(Nothing, {opened}) Else _openPopup.HideDropDown()
         End Sub
