@@ -19,6 +19,9 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private ReadOnly _contextMenus As New Dictionary(Of Control, ContextMenuStrip)
         Private _popupMenu As ContextMenuStrip
         Private _popupKey As String
+        Private _openPopup As ToolStripDropDownItem
+        Private _formsAtOpen As Form()
+        Private ReadOnly _popupDropDowns As New List(Of ToolStripDropDown)
 
         ''' <summary>A tool was clicked (e.Tool is the root tool; a state button has already changed Checked).</summary>
         Public Event ToolClick As EventHandler(Of ToolClickEventArgs)
@@ -58,10 +61,31 @@ Namespace Infragistics.Win.UltraWinToolbars
             End Get
             Set(value As Control)
                 If _container IsNot Nothing Then RemoveHandler _container.HandleCreated, AddressOf Container_HandleCreated
+                If _container IsNot Nothing Then RemoveHandler _container.Disposed, AddressOf DisposePopups
                 _container = value
                 If value IsNot Nothing Then AddHandler value.HandleCreated, AddressOf Container_HandleCreated
+                If value IsNot Nothing Then AddHandler value.Disposed, AddressOf DisposePopups
             End Set
         End Property
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then DisposePopups(Me, EventArgs.Empty)
+            MyBase.Dispose(disposing)
+        End Sub
+
+        ''' <summary>The drop-downs of popup controls are windows of their own, outside the form: they go with the
+        ''' manager, or with the container (a form need not dispose its components).</summary>
+        Private Sub DisposePopups(sender As Object, e As EventArgs)
+            For Each d As ToolStripDropDown In _popupDropDowns
+                ' Mono's drop-down leaves its items, and their controls, undisposed.
+                For Each host As ToolStripControlHost In d.Items.OfType(Of ToolStripControlHost)().ToArray()
+                    host.Control.Dispose()
+                    host.Dispose()
+                Next
+                d.Dispose()
+            Next
+            _popupDropDowns.Clear()
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initializing = True
@@ -197,6 +221,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                 AddHandler strip.MouseUp, AddressOf Strip_MouseUp
                 ' The strip finds its height once it has a handle and font: the dock area follows it.
                 AddHandler strip.SizeChanged, Sub(s, e) TryCast(strip.Parent, UltraToolbarsDockArea)?.UpdateExtent()
+                ' Mono lays the tools that come back from the overflow out in the overflow once more after the strip
+                ' placed them (then they are drawn over the first tools): the strip's layout places them again.
+                AddHandler strip.LayoutCompleted, Sub(s, e) strip.LayoutEngine.Layout(strip, New LayoutEventArgs(strip, Nothing))
                 bar.Strip = strip
             End If
             bar.Strip.Tag = bar
@@ -253,6 +280,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                     path.Remove(root.Key)
                 Else
                     dd.DropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
+                    _popupDropDowns.Add(dd.DropDown)
                     dd.Tag = instance
                     HostPopupControl(dd)
                 End If
@@ -390,7 +418,24 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim instance As ToolBase = TryCast(dd.Tag, ToolBase)
             If instance Is Nothing Then Return
             RaiseEvent BeforeToolDropdown(Me, New BeforeToolDropdownEventArgs(instance.RootTool))
-            If TypeOf instance.RootTool Is PopupControlContainerTool Then HostPopupControl(dd)
+            If TypeOf instance.RootTool Is PopupControlContainerTool Then
+                HostPopupControl(dd)
+                _openPopup = dd
+                _formsAtOpen = Application.OpenForms.Cast(Of Form).ToArray()
+                RemoveHandler Application.Idle, AddressOf Popup_Idle
+                AddHandler Application.Idle, AddressOf Popup_Idle
+            End If
+        End Sub
+
+        ''' <summary>A window that opens (from a button of the popup) takes the focus: the popup closes and gives up the
+        ''' keyboard. Mono learns of that focus change from a window manager, which Xvfb lacks, so it is told here.</summary>
+        Private Sub Popup_Idle(sender As Object, e As EventArgs)
+            Dim opened As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not _formsAtOpen.Contains(f))
+            If opened Is Nothing AndAlso _openPopup.DropDown.Visible Then Return
+            RemoveHandler Application.Idle, AddressOf Popup_Idle
+            If opened Is Nothing OrElse Not _openPopup.DropDown.Visible Then Return
+            Dim focusChanged As MethodInfo = GetType(ToolStripManager).GetMethod("FireAppFocusChanged", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(Form)}, Nothing)
+            If focusChanged IsNot Nothing Then focusChanged.Invoke(Nothing, {opened}) Else _openPopup.HideDropDown()
         End Sub
 
         ''' <summary>Puts the control of a popup control container tool into the item's drop-down.</summary>
@@ -403,11 +448,15 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim host As ToolStripControlHost = TryCast(If(dd.DropDown.Items.Count > 0, dd.DropDown.Items(0), Nothing), ToolStripControlHost)
             If host Is Nothing OrElse host.Control IsNot c OrElse c.Parent IsNot dd.DropDown Then
                 dd.DropDown.Items.Clear()
+                ' The drop-down is a window of its own: bound lists in the control need a binding context of it.
+                If dd.DropDown.BindingContext Is Nothing Then dd.DropDown.BindingContext = New BindingContext
                 If c.Parent IsNot Nothing Then c.Parent.Controls.Remove(c)
                 host = New ToolStripControlHost(c) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
                 dd.DropDown.Items.Add(host)
             End If
             c.Visible = True
+            ' The control fills the drop-down from its corner, not at its place in the form's designer.
+            c.Location = Point.Empty
             host.Size = c.Size
         End Sub
 
