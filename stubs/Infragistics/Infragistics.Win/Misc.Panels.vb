@@ -329,15 +329,6 @@ Namespace Infragistics.Win.Misc
             MyBase.Padding = Padding.Add(New Padding(3), _contentPadding.ToPadding())
         End Sub
 
-        ''' <summary>The content area; without a caption it is all inside the border, less ContentPadding.</summary>
-        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
-            Get
-                If Not String.IsNullOrEmpty(Text) Then Return MyBase.DisplayRectangle
-                Dim p As Padding = Padding.Add(New Padding(1), _contentPadding.ToPadding())
-                Return New Rectangle(p.Left, p.Top, Math.Max(0, Width - p.Horizontal), Math.Max(0, Height - p.Vertical))
-            End Get
-        End Property
-
         Private Sub UpdateLook()
             ApplyColors(Me, _appearance.Peek)
             Dim content As Appearance = _contentAppearance.Peek
