@@ -325,6 +325,33 @@ Public Class CashJournalTests
         End Using
     End Sub
 
+    ''' <summary>After a booking with the second account and cost centre chosen, the cleared combos hand out no row:
+    ''' the next bookings have no account and no cost centre.</summary>
+    <Fact>
+    Public Sub BookingAfterOneWithTheSecondItemsChosenHasNoAccountAndNoCostCentre()
+        Using db As New ProgramDatabase
+            STG.cdCashBox.executeCommand("insert into StmKasseSK (Klasse, Konto, Bezeichnung, MWST, aktiv, keyauto) values ('4', '4930', 'Papier', 19, 1, '0')")
+            STG.cdCashBox.executeCommand("insert into StmKasseSK (Klasse, Konto, Bezeichnung, MWST, aktiv, keyauto) values ('8', '8400', 'Erloese', 19, 1, '0')")
+            STG.cdCashBox.executeCommand("insert into KS (Nummer, Bezeichnung) values ('100', 'Verwaltung')")
+            STG.cdCashBox.executeCommand("insert into KS (Nummer, Bezeichnung) values ('200', 'Vertrieb')")
+            STG.cdCashBox = New clsDataCashBox
+            Dim main As Kasse = OpenMain()
+            For Each text As String In {"eins", "zwei", "drei"}
+                main.Datum.Value = Today
+                main.Buchungstext.Text = text
+                main.Einnahme.Value = 10.0
+                If text = "eins" Then main.SK.SelectedIndex = 1 : main.CostCenter.SelectedIndex = 1
+                MessageBoxAnswerer.Click(main.cmdAdd)
+            Next
+            Assert.Equal("200", CStr(Stored("select KS from Kasse where Buchungstext like 'eins'")))
+            For Each text As String In {"zwei", "drei"}
+                Assert.Equal(DBNull.Value, Stored("select Konto from Kasse where Buchungstext like '" & text & "'"))
+                Assert.Equal(DBNull.Value, Stored("select KS from Kasse where Buchungstext like '" & text & "'"))
+            Next
+            main.Close()
+        End Using
+    End Sub
+
     ''' <summary>New, copied and changed bookings dated outside the shown December leave it with December's own totals.</summary>
     <Fact>
     Public Sub BookingsOutsideTheShownPeriodLeaveItWithItsOwnTotals()

@@ -122,6 +122,29 @@ Public Class MasterDataTests
         End Using
     End Sub
 
+    ''' <summary>An account set to Aktiv "Nein" is not in the Konto lists of the new-booking pane and the row editor,
+    ''' also after a new start.</summary>
+    <Fact>
+    Public Sub InactiveAccountIsNotInTheAccountLists()
+        Using db As New ProgramDatabase
+            Dim grid = OpenMasterData("SK")
+            AddRow(grid, "Klasse", "4", "Konto", "4930", "Bezeichnung", "Papier", "aktiv", True)
+            AddRow(grid, "Klasse", "8", "Konto", "8400", "Bezeichnung", "Erloese", "aktiv", True)
+            IGGrid.GridFunctions.FindRow(grid, "Konto", "8400", True, True)
+            EnterCell(grid, "aktiv", "Nein")
+            grid.ActiveRow.Update()
+            Dim Accounts = Function(combo As Infragistics.Win.UltraWinGrid.UltraCombo) combo.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Konto"))).ToArray
+            Assert.Equal({"4930"}, Accounts(STG.MainForm.SK))
+            Assert.Equal({"4930"}, Accounts(STG.MainForm.EditSK))
+            CloseAll()
+            STG.MainForm = New Kasse
+            STG.MainForm.Show()
+            Application.DoEvents()
+            Assert.Equal({"4930"}, Accounts(STG.MainForm.SK))
+            STG.MainForm.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CostCentresAddedChangedAndDeletedShowInTheCostCentreCombo()
         Using db As New ProgramDatabase

@@ -68,7 +68,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _setting = True
                 Try
                     _dataSource = value
-                    MyBase.DataSource = If(value Is Nothing, Nothing, New ComboList(Me, value))
+                    MyBase.DataSource = If(value Is Nothing, Nothing, New ComboList(Me, value, TryCast(value, IBindingListView)?.Filter))
                 Finally
                     _setting = False
                 End Try
@@ -159,6 +159,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     Next
                 End If
                 SelectedIndex = idx
+                If SelectedIndex <> idx Then SelectedIndex = idx ' Mono moves -1 on to the list's position (clamped to the first row)
                 If idx < 0 AndAlso MyBase.DropDownStyle = ComboBoxStyle.DropDown Then
                     Text = If(_value Is Nothing OrElse TypeOf _value Is DBNull OrElse DataSource IsNot Nothing, "", _value.ToString())
                 End If
@@ -242,12 +243,13 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         ''' <summary>The combo's own view of its list: a change of the list (and the position it brings, the first row)
-        ''' chooses nothing; the combo shows its kept value again.</summary>
+        ''' chooses nothing; the combo shows its kept value again. The list keeps its filter (Mono's BindingSource clears it).</summary>
         Private Class ComboList
             Inherits BindingSource
             Private ReadOnly _owner As UltraCombo
-            Public Sub New(owner As UltraCombo, list As Object)
+            Public Sub New(owner As UltraCombo, list As Object, filter As String)
                 MyBase.New(list, "")
+                Me.Filter = filter
                 _owner = owner
             End Sub
             Protected Overrides Sub OnListChanged(e As ListChangedEventArgs)
