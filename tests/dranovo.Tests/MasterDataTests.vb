@@ -298,4 +298,39 @@ Public Class MasterDataTests
         End Using
     End Sub
 
+    ''' <summary>Types into the current cell and presses a key as Mono delivers it to the cell's editor: first as a
+    ''' dialog key, then to the editor itself, which hands it on to the grid.</summary>
+    Private Shared Sub TypeAndPress(ByVal view As DataGridView, ByVal Text As String, ByVal Key As Keys)
+        view.BeginEdit(True)
+        view.EditingControl.Text = Text
+        Dim m As Message = Message.Create(view.EditingControl.Handle, &H100, New IntPtr(Key), IntPtr.Zero)
+        If view.EditingControl.PreProcessControlMessage(m) <> PreProcessControlState.MessageProcessed Then
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(view.EditingControl, {m})
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>An account changed in three cells with Tab and left by the Up key, then another left by Down, is stored
+    ''' (the handler saves and binds the table anew while the grid moves on; Tab stays in the row).</summary>
+    <Fact>
+    Public Sub AccountChangedAndLeftByKeyIsStored()
+        Using db As New ProgramDatabase
+            Dim grid = OpenMasterData("SK")
+            AddRow(grid, "Klasse", "4", "Konto", "4930", "Bezeichnung", "Papier", "MWST", 19.0)
+            AddRow(grid, "Klasse", "8", "Konto", "8400", "Bezeichnung", "Erloese", "MWST", 19.0)
+            Dim view = grid.Controls.OfType(Of DataGridView).First
+            IGGrid.GridFunctions.FindRow(grid, "Konto", "8400", True, True)
+            view.CurrentCell = view.CurrentRow.Cells("Konto")
+            TypeAndPress(view, "8401", Keys.Tab)
+            TypeAndPress(view, "Erloese2", Keys.Tab)
+            TypeAndPress(view, "7", Keys.Up)
+            Assert.Equal(7.0, CDbl(Stored("select MWST from StmKasseSK where Konto='8401' and Bezeichnung='Erloese2'")))
+            IGGrid.GridFunctions.FindRow(grid, "Konto", "4930", True, True)
+            view.CurrentCell = view.CurrentRow.Cells("Bezeichnung")
+            TypeAndPress(view, "Papier2", Keys.Down)
+            Assert.Equal("Papier2", STG.cdCashBox.getExecuteString("select Bezeichnung from StmKasseSK where Konto='4930'"))
+            CloseAll()
+        End Using
+    End Sub
+
 End Class

@@ -283,11 +283,12 @@ Namespace Infragistics.Win.UltraWinGrid
             _footer.Invalidate()
         End Sub
 
-        ''' <summary>A row the user leaves by a mouse click is committed while the DataGridView still moves to the clicked
-        ''' cell: AfterRowUpdate then follows the click, as its handler may bind the grid anew.</summary>
+        ''' <summary>A row the user leaves by a click or a key is committed while the DataGridView still moves on: AfterRowUpdate
+        ''' then follows, as its handler may bind the grid anew (CommitRow raises it at once). A cell written while it is
+        ''' edited does not commit its row (LeaveRow).</summary>
         Private Sub Table_RowChanged(sender As Object, e As DataRowChangeEventArgs) Handles _table.RowChanged
-            If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change OrElse Not _pending.Remove(e.Row) Then Return
-            If Control.MouseButtons <> MouseButtons.None AndAlso IsHandleCreated Then
+            If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change OrElse Not _pending.Contains(e.Row) OrElse View.IsCurrentCellInEditMode Then Return
+            If IsHandleCreated Then
                 BeginInvoke(New Action(Of Object)(AddressOf RaiseRowUpdate), e.Row)
             Else
                 RaiseRowUpdate(e.Row)
@@ -295,7 +296,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub RaiseRowUpdate(key As Object)
-            If _inRowUpdate Then Return
+            If _inRowUpdate OrElse Not _pending.Remove(key) Then Return
             Dim r As UltraGridRow = Nothing
             If Not _rowCache.TryGetValue(key, r) Then Return
             _inRowUpdate = True
@@ -540,7 +541,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 MessageBox.Show(Me, ex.Message, "Zeile speichern", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return False
             End Try
-            If _pending.Remove(key) Then RaiseRowUpdate(key)
+            RaiseRowUpdate(key)
             SyncViewRows()
             Return True
         End Function
@@ -674,7 +675,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' the AfterRowUpdate of such a row follows when the user leaves it by mouse or key.</summary>
         Private Sub LeaveRow(row As UltraGridRow)
             Dim drv As DataRowView = If(row Is Nothing, Nothing, TryCast(row.ListObject, DataRowView))
-            If drv Is Nothing OrElse drv.IsEdit OrElse drv.IsNew OrElse Not IsHandleCreated OrElse Not _pending.Remove(drv.Row) Then Return
+            If drv Is Nothing OrElse drv.IsEdit OrElse drv.IsNew OrElse Not IsHandleCreated OrElse Not _pending.Contains(drv.Row) Then Return
             BeginInvoke(New Action(Of Object)(AddressOf RaiseRowUpdate), drv.Row)
         End Sub
 
@@ -683,6 +684,13 @@ Namespace Infragistics.Win.UltraWinGrid
             ' Set while the DataGridView handles the key (it moves the current cell on it).
             _keyMove = True
             If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() _keyMove = False))
+        End Sub
+
+        ''' <summary>A grid that loses the focus leaves its row, as the real grid's UpdateMode OnRowChangeOrLostFocus does:
+        ''' once the focus has gone on, as AfterRowUpdate may bind the grid anew. A cell still in edit stays so (Mono keeps
+        ''' its editor open).</summary>
+        Private Sub View_LostFocus(sender As Object, e As EventArgs) Handles View.LostFocus
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() If Not ContainsFocus AndAlso Not IsDisposed AndAlso Not View.IsCurrentCellInEditMode Then UpdateData()))
         End Sub
 
         Private Sub View_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles View.EditingControlShowing
