@@ -77,12 +77,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         ''' manager, or with the container (a form need not dispose its components).</summary>
         Private Sub DisposePopups(sender As Object, e As EventArgs)
             For Each d As ToolStripDropDown In _popupDropDowns
-                ' Mono's drop-down leaves its items, and their controls, undisposed.
-                For Each host As ToolStripControlHost In d.Items.OfType(Of ToolStripControlHost)().ToArray()
-                    host.Control.Dispose()
-                    host.Dispose()
-                Next
-                d.Dispose()
+                DisposeWithControls(d)
             Next
             _popupDropDowns.Clear()
         End Sub

@@ -1,5 +1,23 @@
 ' Stand-in for Infragistics.Win.Misc (stubs/Infragistics): UltraPopupControlContainer, showing its PopupControl
-' in a drop-down window (ToolStripDropDown) after its Opening event.
+' in a drop-down window (ToolStripDropDown) after its Opening event; PopupDropDowns, the stand-ins' plumbing that
+' disposes such a drop-down with its controls.
+Namespace Infragistics.Win
+
+    ''' <summary>Stand-in plumbing: a drop-down that hosts controls is a window of its own, outside the form.</summary>
+    Public Module PopupDropDowns
+        ''' <summary>Disposes the drop-down with the controls it hosts.</summary>
+        Public Sub DisposeWithControls(d As ToolStripDropDown)
+            ' Mono's drop-down leaves its items, and their controls, undisposed.
+            For Each host As ToolStripControlHost In d.Items.OfType(Of ToolStripControlHost)().ToArray()
+                host.Control.Dispose()
+                host.Dispose()
+            Next
+            d.Dispose()
+        End Sub
+    End Module
+
+End Namespace
+
 Namespace Infragistics.Win.Misc
 
     ''' <summary>Shows PopupControl in a drop-down window at a screen point; Opening may cancel it.</summary>
@@ -59,6 +77,7 @@ Namespace Infragistics.Win.Misc
             If e.Cancel OrElse PopupControl Is Nothing Then Return False
             If _host Is Nothing OrElse _host.Control IsNot PopupControl Then
                 If _dropDown IsNot Nothing Then _dropDown.Dispose()
+                If PopupControl.FindForm() IsNot Nothing Then AddHandler PopupControl.FindForm().FormClosed, AddressOf DisposePopup
                 PopupControl.Location = Point.Empty
                 _host = New ToolStripControlHost(PopupControl) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False}
                 _dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
@@ -74,12 +93,18 @@ Namespace Infragistics.Win.Misc
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso _dropDown IsNot Nothing Then
-                Close()
-                _dropDown.Dispose()
-                _dropDown = Nothing
-            End If
+            If disposing Then DisposePopup(Me, EventArgs.Empty)
             MyBase.Dispose(disposing)
+        End Sub
+
+        ''' <summary>The drop-down and the popup control in it go with the container, or when the form closes (a form
+        ''' need not dispose its components, and a dialog is often only closed).</summary>
+        Private Sub DisposePopup(sender As Object, e As EventArgs)
+            If _dropDown Is Nothing Then Return
+            Close()
+            DisposeWithControls(_dropDown)
+            _dropDown = Nothing
+            _host = Nothing
         End Sub
     End Class
 
