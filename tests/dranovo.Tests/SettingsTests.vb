@@ -260,6 +260,37 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ReminderTimeTypedInTheDropDownIsKept()
+        Using db As New ProgramDatabase
+            db.Answerer.CancelBackupReminder = False
+            Dim main As Kasse = OpenMain()
+            Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            OnDialog(Of dlgBackup)(Sub(d)
+                                       ' "Automatisch erinnern" opens, a click goes into the time box, the keys go where the focus is.
+                                       d.cmdMsBackupCFG.DropDown()
+                                       For Each msg As Integer In {&H201, &H202}
+                                           wndProc.Invoke(d.msBackupTime, {Message.Create(d.msBackupTime.Handle, msg, IntPtr.Zero, New IntPtr(&H50005))})
+                                       Next
+                                       Dim focused As Control = If(MessageBoxAnswerer.AllControls(d.GroupBoxMSBackupCFG).Concat(MessageBoxAnswerer.AllControls(d)).FirstOrDefault(Function(c) c.Focused), d)
+                                       ' End, then Backspace twice and "30" as the characters Mono makes of them.
+                                       For Each key As Message In {Message.Create(focused.Handle, &H100, New IntPtr(Keys.End), IntPtr.Zero)}.Concat(
+                                                                  (ChrW(8) & ChrW(8) & "30").Select(Function(c) Message.Create(focused.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)))
+                                           wndProc.Invoke(focused, {key})
+                                       Next
+                                       d.Close()
+                                   End Sub)
+            Dim dl As New dlgBackup
+            dl.Initialize_MSBACKUP()
+            dl.ShowDialog()
+            Assert.Null(DialogError)
+            Assert.Equal("16:30", CFG.App.DataBaseServiceMSQL.BackupTime)
+            ' Nothing of the drop-down is left for Mono's finalizer, which would run after the display is gone.
+            Assert.True(dl.msBackupTime.IsDisposed)
+            CloseMain(main)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AccessMaintenanceLeavesTheCompactedCopyAsBak()
         Using db As New ProgramDatabase
             Dim mdb As String = Path.Combine(db.DataDirectory, "Kasse.mdb")

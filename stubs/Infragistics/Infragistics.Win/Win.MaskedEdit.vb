@@ -92,6 +92,13 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
             MyBase.OnTextChanged(e)
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
+
+        ''' <summary>A click gives the editor the focus also where no container control selects it, as in a popup's
+        ''' drop-down (Mono's MaskedTextBox, unlike its TextBox, leaves that to the container).</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If Not Focused Then Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
     End Class
 
 End Namespace
