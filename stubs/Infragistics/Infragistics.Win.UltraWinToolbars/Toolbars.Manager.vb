@@ -445,6 +445,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                 dd.DropDown.Items.Clear()
                 ' The drop-down is a window of its own: bound lists in the control need a binding context of it.
                 If dd.DropDown.BindingContext Is Nothing Then dd.DropDown.BindingContext = New BindingContext
+                ' The control keeps the font it has in the form; in the drop-down it would take the tool's (Mono's menu
+                ' font, bold for "Start"), in which a caption beside a picture no longer fits.
+                c.Font = c.Font
                 If c.Parent IsNot Nothing Then c.Parent.Controls.Remove(c)
                 host = New ToolStripControlHost(c) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
                 dd.DropDown.Items.Add(host)
