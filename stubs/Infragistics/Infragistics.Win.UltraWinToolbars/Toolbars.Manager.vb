@@ -77,12 +77,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         ''' manager, or with the container (a form need not dispose its components).</summary>
         Private Sub DisposePopups(sender As Object, e As EventArgs)
             For Each d As ToolStripDropDown In _popupDropDowns
-                ' Mono's drop-down leaves its items, and their controls, undisposed.
-                For Each host As ToolStripControlHost In d.Items.OfType(Of ToolStripControlHost)().ToArray()
-                    host.Control.Dispose()
-                    host.Dispose()
-                Next
-                d.Dispose()
+                DisposeWithControls(d)
             Next
             _popupDropDowns.Clear()
         End Sub
@@ -450,6 +445,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                 dd.DropDown.Items.Clear()
                 ' The drop-down is a window of its own: bound lists in the control need a binding context of it.
                 If dd.DropDown.BindingContext Is Nothing Then dd.DropDown.BindingContext = New BindingContext
+                ' The control keeps the font it has in the form; in the drop-down it would take the tool's (Mono's menu
+                ' font, bold for "Start"), in which a caption beside a picture no longer fits.
+                c.Font = c.Font
                 If c.Parent IsNot Nothing Then c.Parent.Controls.Remove(c)
                 host = New ToolStripControlHost(c) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
                 dd.DropDown.Items.Add(host)
