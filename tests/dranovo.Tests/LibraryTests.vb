@@ -42,6 +42,9 @@ Public Class LibraryTests
         Assert.False(New StringComparer("Kasse", "StmKasseSK").isInValueList("kasse"))
         Assert.True(New StringComparer("Kasse", "StmKasseSK").isInValueList("STMKASSESK", False))
         Assert.False(New StringComparer("Kasse").isInValueList("KS", False))
+        Dim tables As New StringComparer("Kasse", "StmKasseSK")
+        Assert.True(tables.isInValueList("stmkassesk", False))
+        Assert.True(tables.isInValueList("StmKasseSK"))
     End Sub
 
 End Class

@@ -22,10 +22,11 @@ Public Module StringFunctions
             Try
                 If CompareOrdinal = False Then
                     Dim i As Integer
+                    Dim lowarr As New ObjectModel.Collection(Of String)
                     For i = 0 To sarr.Count - 1
-                        sarr(i) = sarr(i).ToLower
+                        lowarr.Add(sarr(i).ToLower)
                     Next
-                    Return sarr.Contains(StringVal.ToLower)
+                    Return lowarr.Contains(StringVal.ToLower)
                 Else
                     Return sarr.Contains(StringVal)
                 End If
