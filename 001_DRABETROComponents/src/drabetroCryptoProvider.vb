@@ -23,6 +23,7 @@ Public Class drabetroCryptoProvider
             End With
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -34,6 +35,7 @@ Public Class drabetroCryptoProvider
             End With
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -46,6 +48,7 @@ Public Class drabetroCryptoProvider
             DES.Key = ASCIIEncoding.ASCII.GetBytes(MyKey)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -54,6 +57,7 @@ Public Class drabetroCryptoProvider
             DES.IV = ASCIIEncoding.ASCII.GetBytes(MyIV)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -89,8 +93,7 @@ Public Class drabetroCryptoProvider
             Dim fs As New FileStream(FromFileName, FileMode.Open)
             Dim cs As New CryptoStream(fs, DES.CreateDecryptor, CryptoStreamMode.Read)
             br = New BinaryReader(cs)
-            Dim b(CInt(fs.Length())) As Byte
-            br.Read(b, 0, CInt(fs.Length))
+            Dim b() As Byte = br.ReadBytes(CInt(fs.Length))
 
             br.Close()
             br = Nothing
@@ -119,8 +122,7 @@ Public Class drabetroCryptoProvider
             End With
             Dim cs As New CryptoStream(x, DES.CreateDecryptor, CryptoStreamMode.Read)
             br = New BinaryReader(cs)
-            Dim b(CInt(x.Length())) As Byte
-            br.Read(b, 0, CInt(x.Length))
+            Dim b() As Byte = br.ReadBytes(CInt(x.Length))
 
             br.Close()
             br = Nothing

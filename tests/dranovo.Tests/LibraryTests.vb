@@ -16,9 +16,9 @@ Public Class LibraryTests
             Assert.NotEqual(data, File.ReadAllBytes(fileName).Take(data.Length).ToArray)
 
             Dim fromFile As Byte() = New drabetroCryptoProvider(IV, Key).DecryptFileToByte(fileName)
-            Assert.Equal(data, fromFile.Take(data.Length).ToArray)
+            Assert.Equal(data, fromFile)
             Dim fromBytes As Byte() = New drabetroCryptoProvider(IV, Key).DecryptByte(File.ReadAllBytes(fileName))
-            Assert.Equal(data, fromBytes.Take(data.Length).ToArray)
+            Assert.Equal(data, fromBytes)
 
             ' A wrong key shows the library's message; under Mono the reader's second Close in
             ' Finally throws the padding error again.
