@@ -25,6 +25,8 @@ Public Class AccessDatabaseCompacter
                 Dim compactFileName As String = accessFileName.Replace(fi.Extension, ".cmp")
                 Dim engine As JRO.JetEngine = New JRO.JetEngine()
 
+                ' A .cmp file left by an earlier run would make compacting fail.
+                System.IO.File.Delete(compactFileName)
                 ' Source and target use the same password, so the compacted copy stays protected.
                 If UseAce12 Then
                     engine.CompactDatabase("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & accessFileName & ";Jet OLEDB:Database Password=<DB_PASSWORD>;Jet OLEDB:Engine Type=5", "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & compactFileName & ";Jet OLEDB:Database Password=<DB_PASSWORD>;Jet OLEDB:Engine Type=5")
@@ -73,6 +75,7 @@ Public Class AccessDatabaseCompacter
                 Dim compactFileName As String = accessFileName.Replace(fi.Extension, ".cmp")
                 Dim engine As JRO.JetEngine = New JRO.JetEngine()
 
+                System.IO.File.Delete(compactFileName)
                 If UseAce12 Then
                     engine.CompactDatabase("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & accessFileName & ";Jet OLEDB:Database Password=<DB_PASSWORD>;Jet OLEDB:Engine Type=5", "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & compactFileName & ";Jet OLEDB:Database Password=<DB_PASSWORD>;Jet OLEDB:Engine Type=5")
                 Else

@@ -295,6 +295,8 @@ Public Class SettingsTests
         Using db As New ProgramDatabase
             Dim mdb As String = Path.Combine(db.DataDirectory, "Kasse.mdb")
             File.WriteAllBytes(mdb, {1, 2, 3})
+            ' A .cmp file left by an earlier run that failed.
+            File.WriteAllBytes(Path.Combine(db.DataDirectory, "Kasse.cmp"), {9})
             CFG.Client.MainDB.DatabaseDirectory = mdb
             Dim dl As New dlgBackup
             dl.Initialize_MSACCESS()
