@@ -458,6 +458,8 @@ Module CFG
                     TBL = dv.ToTable
                 End If
                 User.TBL = TBL
+                Dim editorBytes As Byte() = getConfigBinary(typConfiguration.TextEditor)
+                If Not IsNothing(editorBytes) Then User.TextEditorParameter = New CFG.clsConfiguration.TextEditorUserParameter(editorBytes)
             Catch ex As Exception
                 msgDRABETRO(ex.Message)
             End Try
