@@ -27,7 +27,7 @@ Public Class DRABETROFileDialogManager
     ''' after it. Each entry is one "label|pattern" pair in the dialog Filter format. A type value
     ''' outside 0 to 13 fails the lookup in SystemDialogFilter.
     ''' </summary>
-    Private strFT() As String = {"Alle Dateien (*.)|*.", _
+    Private strFT() As String = {"Alle Dateien (*.*)|*.*", _
                                  "Word-Dokument (*.doc)|*.doc", _
                                  "Word-Dokument (*.docx)|*.docx", _
                                  "Excel-Dokument (*.xls)|*.xls", _
