@@ -78,7 +78,7 @@ Public Class GridActiveEditRow
             If canEdit Then
                 Return True
             Else
-                msgDRABETRO("Bitte markieren Sie eine Zeile.", MsgBoxStyle.Exclamation)
+                If showMessage Then msgDRABETRO("Bitte markieren Sie eine Zeile.", MsgBoxStyle.Exclamation)
                 Return False
             End If
         Catch ex As Exception
