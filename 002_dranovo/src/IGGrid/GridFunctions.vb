@@ -230,7 +230,7 @@ Public Module GridFunctions
     Public Sub activateFistLast(ByVal G As UltraGrid, ByVal First As Boolean, Optional setSelected As Boolean = False)
         Try
 
-            ' If the row activated first is the filter row, PrevRow is performed once. setSelected
+            ' If the row activated first is the filter row, NextRow is performed once. setSelected
             ' only affects the last-row branch.
             If First Then
                 G.PerformAction(UltraGridAction.FirstRowInGrid)
@@ -238,7 +238,7 @@ Public Module GridFunctions
                     If Not IsNothing(.ActiveRow) Then
 
                         If .ActiveRow.IsFilterRow Then
-                            .PerformAction(UltraGridAction.PrevRow)
+                            .PerformAction(UltraGridAction.NextRow)
                         End If
                     End If
                 End With
