@@ -83,7 +83,7 @@ Partial Public Class Kasse
             ' For a fixed opening balance this call runs before the dialog reads the current
             ' value.
             If cdCashBox.AnfangsBestandFixed Then cdCashBox.AnfangsBestandSetFixDate()
-            Dim di As New dlgInput(cdCashBox.Anfangsbestand, "Anfangsbestand:")
+            Using di As New dlgInput(cdCashBox.Anfangsbestand, "Anfangsbestand:")
             With di
                 ' A negative opening balance cannot be entered.
                 .UltraNumericEditor1.MinValue = 0
@@ -98,6 +98,9 @@ Partial Public Class Kasse
                                 cdCashBox.Anfangsbestand = .UltraNumericEditor1.Value
                                 ZusatzInfos(True, True, True)
                             End If
+                        Else
+                            cdCashBox.Anfangsbestand = .UltraNumericEditor1.Value
+                            ZusatzInfos(True, True, True)
                         End If
                     Else
                         ' Raising the opening balance needs no check. This branch is reached only
@@ -107,6 +110,7 @@ Partial Public Class Kasse
                     End If
                 End If
             End With
+            End Using
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
@@ -141,8 +145,9 @@ Partial Public Class Kasse
     End Sub
     Private Sub appManageCBX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles appManageCBX.Click
         Try
-            Dim dl As New dlgCashBoxList
-            dl.ShowDialog(Me)
+            Using dl As New dlgCashBoxList
+                dl.ShowDialog(Me)
+            End Using
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
