@@ -78,13 +78,14 @@ Partial Public Class Kasse
             With UltraTabControlTMPL
                 Select Case .SelectedTab.Index
                     Case 0
+                        Dim selectedID As Object = GridTMPL.ActiveRow.Cells("ID").Value
                         GridTMPL.DataSource = STG.cdCashBox.Tables.StmTemplates.ToView(False, False, "TP=1", "Bezeichnung")
                         ' The tab's Tag tells the two booking defaults apart. A Tag of 0 stores
                         ' the booking template, and any other Tag stores the booking-out template.
                         If .SelectedTab.Tag = 0 Then
-                            CFG.App.PrintTemplateBookingID = GridTMPL.ActiveRow.Cells("ID").Value
+                            CFG.App.PrintTemplateBookingID = selectedID
                         Else
-                            CFG.App.PrintTemplateBookingOutID = GridTMPL.ActiveRow.Cells("ID").Value
+                            CFG.App.PrintTemplateBookingOutID = selectedID
                         End If
                     Case 1
                         CFG.App.PrintTemplateJournalID = GridTMPL.ActiveRow.Cells("ID").Value
