@@ -207,17 +207,17 @@ Public Module DataBaseUpdate
             If UpdateIndex < 3 Then
                 If UpdateIndex < 1 Then
                     'Update1: add idate to vzcbx
-                    ExecuteUpdate1(df)
+                    If Not ExecuteUpdate1(df) Then Exit Sub
                     SetUpdateIndex(df, 1)
                 End If
                 If UpdateIndex < 2 Then
                     'Update2: add mcode to TemplateKasse
-                    ExecuteUpdate2(df)
+                    If Not ExecuteUpdate2(df) Then Exit Sub
                     SetUpdateIndex(df, 2)
                 End If
                 If UpdateIndex < 3 Then
                     'Update3: add keyauto to StmKasseSK
-                    ExecuteUpdate3(df)
+                    If Not ExecuteUpdate3(df) Then Exit Sub
                     SetUpdateIndex(df, 3)
                 End If
             End If
@@ -228,7 +228,7 @@ Public Module DataBaseUpdate
     End Sub
     Private Function ExecuteUpdate1(e As clsDataOperator) As Boolean
         Try
-            e.executeCommand("alter table vzcbx add idate date null", True)
+            If Not e.executeCommand("alter table vzcbx add idate date null", True) Then Return False
             Return True
         Catch ex As Exception
             msgDRABETRO(ex.Message, , "Datenbankupdate 1.0")
@@ -238,7 +238,7 @@ Public Module DataBaseUpdate
     End Function
     Private Function ExecuteUpdate2(e As clsDataOperator) As Boolean
         Try
-            e.executeCommand("alter table TemplateKasse add mcode varchar(20) with compression null", True)
+            If Not e.executeCommand("alter table TemplateKasse add mcode varchar(20) with compression null", True) Then Return False
             Return True
         Catch ex As Exception
             msgDRABETRO(ex.Message, , "Datenbankupdate 1.1")
@@ -247,7 +247,7 @@ Public Module DataBaseUpdate
     End Function
     Private Function ExecuteUpdate3(e As clsDataOperator) As Boolean
         Try
-            e.executeCommand("alter table StmKasseSK add keyauto varchar(5) with compression null", True)
+            If Not e.executeCommand("alter table StmKasseSK add keyauto varchar(5) with compression null", True) Then Return False
             ' This must follow the alter, because it fills the new column for existing rows with
             ' 0.
             e.executeCommand("update StmKasseSK set keyauto=0", True)
