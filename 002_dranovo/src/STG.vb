@@ -98,7 +98,7 @@ Module STG
         Try
             Dim oInSecurity = IO.Directory.GetAccessControl(FolderPath)
 
-            oInSecurity.AddAccessRule(New FileSystemAccessRule(AccountName, NewRights, InheritanceFlags.None, PropagationFlags.InheritOnly, AccessControlType.Allow))
+            oInSecurity.AddAccessRule(New FileSystemAccessRule(AccountName, NewRights, InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
             IO.Directory.SetAccessControl(FolderPath, oInSecurity)
         Catch ex As Exception
             If AccountName = "Jeder" Then
