@@ -1280,7 +1280,7 @@ nextObj:
             If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                 executeCommand("Alter Table Kasse Alter column Beleg counter(1)", True)
             Else
-                executeCommand("DBCC CHECKIDENT('Kasse', RESEED, 1) ", True)
+                executeCommand("DBCC CHECKIDENT('Kasse', RESEED, 0) ", True)
             End If
         Catch ex As Exception
             MsgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)

@@ -205,9 +205,8 @@ Public Class SettingsTests
             ClickButton(main.appResetTestData)
             Assert.Equal(0, main.UltraGrid1.Rows.Count)
             Book(main, 5, "Erste Buchung")
-            ' The program reseeds with DBCC CHECKIDENT('Kasse', RESEED, 1): on a table that has had rows
-            ' SQL Server goes on with 1 + 1 (the dialog says "bei 1", which holds for Access).
-            Assert.Equal(2L, STG.cdCashBox.getExecuteLong("select max(Beleg) from Kasse"))
+            ' The dialog says the numbering starts again at 1.
+            Assert.Equal(1L, STG.cdCashBox.getExecuteLong("select max(Beleg) from Kasse"))
             Assert.Equal(1, main.UltraGrid1.Rows.Count)
             CloseMain(main)
         End Using
