@@ -73,6 +73,9 @@ Public Class clsDataOperator
             Return True
         Catch Ex As Exception
             msgDRABETRO(Ex.Message, MsgBoxStyle.OkOnly, "Daten abfragen")
+            If Not multiOperation Then
+                STG.closeConn()
+            End If
             Return False
         End Try
     End Function
@@ -122,6 +125,9 @@ Public Class clsDataOperator
             Return True
         Catch Ex As Exception
             msgDRABETRO(Ex.Message, MsgBoxStyle.OkOnly, "Daten abfragen")
+            If Not multiOperation Then
+                STG.closeConn()
+            End If
             Return False
         End Try
     End Function
@@ -213,6 +219,9 @@ Public Class clsDataOperator
             Return True
         Catch Ex As Exception
             msgDRABETRO(Ex.Message & " (" & strTBL & ")", MsgBoxStyle.Exclamation, "Speichern")
+            If ResetIDField Then
+                idFeld = ""
+            End If
             STG.closeConn()
             Return False
         End Try
@@ -256,6 +265,9 @@ Public Class clsDataOperator
             Return True
         Catch Ex As Exception
             msgDRABETRO(Ex.Message & " (" & strTBL & ")", MsgBoxStyle.Exclamation, "Speichern")
+            If ResetIDField Then
+                idFeld = ""
+            End If
             STG.closeConn()
             Return False
         End Try
@@ -324,6 +336,9 @@ Public Class clsDataOperator
             Return True
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If Not multiOperation Then
+                STG.closeConn()
+            End If
             Return False
         End Try
     End Function
@@ -353,6 +368,9 @@ Public Class clsDataOperator
             Return objVal
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If Not multiOperation Then
+                STG.closeConn()
+            End If
             Return False
         End Try
     End Function
@@ -384,6 +402,9 @@ Public Class clsDataOperator
 
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If closeCon Then
+                STG.closeConn()
+            End If
             Return 0
         End Try
     End Function
@@ -417,6 +438,9 @@ Public Class clsDataOperator
 
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If closeCon Then
+                STG.closeConn()
+            End If
             Return "-Fehler-"
         End Try
     End Function
@@ -447,6 +471,9 @@ Public Class clsDataOperator
 
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If closeCon Then
+                STG.closeConn()
+            End If
             Return 0
         End Try
     End Function
@@ -483,6 +510,9 @@ Public Class clsDataOperator
 
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If closeCon Then
+                STG.closeConn()
+            End If
             Dim ret As New GetDateValArgs
             Return ret
         End Try
@@ -522,6 +552,9 @@ Public Class clsDataOperator
             Return ret
         Catch Ex As Exception
             msgDRABETRO(Ex.Message)
+            If closeCon Then
+                STG.closeConn()
+            End If
             Dim ret As New GetByteValArgs
             Return ret
         End Try
@@ -730,6 +763,7 @@ Public Class clsDataOperator
             STG.closeConn()
             Return True
         Catch Ex As Exception
+            STG.closeConn()
             Return False
         End Try
     End Function
