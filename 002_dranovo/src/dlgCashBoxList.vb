@@ -82,6 +82,7 @@ Public Class dlgCashBoxList
             End If
             Rwval = Nothing
         Catch ex As Exception
+            e.Cancel = True
             msgDRABETRO(ex.Message)
         End Try
     End Sub
