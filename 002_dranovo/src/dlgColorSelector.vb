@@ -122,7 +122,9 @@ Partial Public Class dlgColorSelector
             If e.KeyCode = Keys.Delete Then
                 ' Removing the button also removes its colour from SelectedColors, because that
                 ' property reads the flow panel's children.
-                FlowLayoutPanel1.Controls.Remove(DirectCast(sender, Windows.Forms.Control))
+                Dim c As Windows.Forms.Control = DirectCast(sender, Windows.Forms.Control)
+                FlowLayoutPanel1.Controls.Remove(c)
+                Me.BeginInvoke(New MethodInvoker(AddressOf c.Dispose))
                 UltraPanelSelection.Refresh()
             End If
         Catch ex As Exception
