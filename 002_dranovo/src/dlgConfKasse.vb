@@ -186,8 +186,8 @@ Public Class dlgConfKasse
             ShowNavigatorImage(CInt(CFG.User.DateRangeEditorNavigatorImage))
             ' The items hold Short values 0 to 3; the setting is a Long and is converted back on
             ' OK.
-            UltraComboEditorKS.Value = CFG.User.CostCenterEditorFormat
-            UltraComboEditorSK.Value = CFG.User.AccountEditorFormat
+            UltraComboEditorKS.Value = CShort(CFG.User.CostCenterEditorFormat)
+            UltraComboEditorSK.Value = CShort(CFG.User.AccountEditorFormat)
 
             ' datev values
             With DatevParameter
