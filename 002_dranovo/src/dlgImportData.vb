@@ -105,9 +105,9 @@ Public Class dlgImportData
             Dim BinaryHandler As New DRABETRO.FTPManager.BinaryHandler
             DataXLS = Infragistics.Documents.Excel.Workbook.Load(BinaryHandler.MemoryStreamFromByte(My.Resources.SKR), Nothing)
             SelectedSoruceType = TypeImportSource.msXLS
-            ' The preview shows the first two cells of row 0 of the sample sheet, which is the
-            ' header row that ImportSK skips.
-            ShowImportTab(String.Concat(DataXLS.Worksheets(0).Rows(0).Cells(0).Value, " ", DataXLS.Worksheets(0).Rows(0).Cells(1).Value), STG.cdCashBox.Tables.StmKasseSK.Table.Rows.Count)
+            ' The preview shows the first two cells of row 1 of the sample sheet, the first row
+            ' after the header row that ImportSK skips.
+            ShowImportTab(String.Concat(DataXLS.Worksheets(0).Rows(1).Cells(0).Value, " ", DataXLS.Worksheets(0).Rows(1).Cells(1).Value), STG.cdCashBox.Tables.StmKasseSK.Table.Rows.Count)
         Catch ex As Exception
             msgDRABETRO("Die Datei konnte nicht als gültiges Excel-Arbeitsblatt eingelesen werden. Eventuell muss sie mit einer höheren Version von MS Excel erstellt werden (mindestens Excel 2003).", vbExclamation)
         End Try
@@ -226,7 +226,8 @@ Public Class dlgImportData
     Private Function GetYesNo(ByVal cl As WorksheetCell) As Integer
         Try
             ' Only "nein", in any letter case, gives 0. Every other value gives -1. An empty cell
-            ' has no value, so ToString fails and the catch returns 0.
+            ' has no value and also gives 0.
+            If cl.Value Is Nothing Then Return 0
             If cl.Value.ToString.ToLower = "nein" Then Return 0
             Return -1
         Catch ex As Exception
