@@ -142,7 +142,7 @@ Partial Public Class drabetroDateRangeEditor
 
     Private Sub showDropDownSelector()
         Try
-            Dim pt As New Point(CType(Me.PointToScreen(Me.Location), Size))
+            Dim pt As Point = Me.PointToScreen(Point.Empty)
             ' Statistic mode takes precedence over the range type. Rolling types get the range
             ' popup instead of the selector.
             If UseStatisticSequence Then
@@ -168,7 +168,7 @@ Partial Public Class drabetroDateRangeEditor
 
     Private Sub showDropDownMouseWheel()
         Try
-            Dim pt As New Point(CType(Me.PointToScreen(Me.Location), Size))
+            Dim pt As Point = Me.PointToScreen(Point.Empty)
             ' The wheel popup is shifted 30 pixels to the right of the selector position.
             UltraPopupControlWheel.Show(New Point(pt.X + 30, pt.Y + Me.Height))
             cmdWheel.Focus()
