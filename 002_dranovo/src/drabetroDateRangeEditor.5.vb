@@ -128,8 +128,8 @@ Partial Public Class drabetroDateRangeEditor
             If UltraDateTimeVon.Value > UltraDateTimeBis.Value Then
                 FreeSpan.DatumVon = UltraDateTimeBis.Value
                 FreeSpan.DatumBis = UltraDateTimeVon.Value
-                UltraDateTimeBis.Value = FreeSpan.DatumVon
-                UltraDateTimeVon.Value = FreeSpan.DatumBis
+                UltraDateTimeVon.Value = FreeSpan.DatumVon
+                UltraDateTimeBis.Value = FreeSpan.DatumBis
                 ' The ValueChanged handlers only relabel while an editor is in edit mode, so the
                 ' label is refreshed here after the programmatic swap.
                 ReadFreeSpanLabel()
