@@ -60,7 +60,7 @@ Namespace drabetroMisc
 
                 Binary.Serialize(ms, HD)
                 ms.Position = 0
-                Dim Array2() As Byte = New Byte(ms.Length) {}
+                Dim Array2() As Byte = New Byte(ms.Length - 1) {}
                 ms.Read(Array2, 0, ms.Length)
                 ms.Position = 0
                 ms.Close()
