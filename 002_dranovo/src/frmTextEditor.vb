@@ -729,9 +729,9 @@ Public Class frmTextEditor
             Me.SetDocName()
 
             '--- Choose new File name
-            If FileDialogManager.showSaveFileDialog(Me, 1, GardeNia.DRABETROTypeFile.doc, GardeNia.DRABETROTypeFile.docx) = DialogResult.OK Then
+            If FileDialogManager.showSaveFileDialog(Me, ToType) = DialogResult.OK Then
                 Me.DocFileName = FileDialogManager.FileName
-                Me.DocFileType = FileDialogManager.SelectedFilterIndexToType()
+                Me.DocFileType = ToType
                 Return Me.SaveFile()
             Else
                 Return False
@@ -1354,9 +1354,8 @@ Public Class frmTextEditor
     Private Sub frmTXT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If TextHasChanged Then
-                ' The save prompt appears only when the document also exists as a file on disk;
-                ' otherwise the window closes without asking.
-                If Me.ContainsExistingDocFile Then
+                ' The save prompt appears for any unsaved change; a document not yet on disk asks
+                ' for a file name when saved.
                     Select Case msgDRABETRO("Möchten Sie Ihre Änderungen speichern?", MsgBoxStyle.YesNoCancel)
                         Case DialogResult.Cancel
                             e.Cancel = True
@@ -1368,7 +1367,6 @@ Public Class frmTextEditor
                                 e.Cancel = True
                             End If
                     End Select
-                End If
 
                 '--- Set Values in CFG object
                 CFG.User.TextEditorParameter.ZoomValue = Me.TextControl1.ZoomFactor
