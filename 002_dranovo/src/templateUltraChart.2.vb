@@ -8,7 +8,7 @@ Partial Public Class templateUltraChart
     ''' </summary>
     Dim XAxisText() As String = {"<DATA_VALUE:##,###,###>", "in tausend EUR"}
     Dim inThousand As Boolean = True
-    Dim RotationCommand As Infragistics.Win.Misc.UltraButton = cmdRotLeft
+    Dim RotationCommand As Infragistics.Win.Misc.UltraButton
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
