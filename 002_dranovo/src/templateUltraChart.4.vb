@@ -114,6 +114,7 @@ Partial Public Class templateUltraChart
                 ' stream for the image's whole lifetime.
                 Dim img As New System.IO.MemoryStream
                 UltraChart1.SaveTo(img, System.Drawing.Imaging.ImageFormat.Png)
+                img.Position = 0
                 Dim Vec = System.Drawing.Image.FromStream(img)
                 Return Vec
             End If
@@ -176,6 +177,7 @@ Partial Public Class templateUltraChart
             ' The title is edited in a multi-line text dialog and is replaced only on OK.
             With New dlgInput(UltraChart1.TitleTop.Text, "Diagramm-Überschrift", dlgInput.TypeInputDialog.TextMultiLine)
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then UltraChart1.TitleTop.Text = .UltraTextEditor1.Text
+                .Dispose()
             End With
         Catch ex As Exception
             msgDRABETRO(ex.Message)
@@ -308,7 +310,7 @@ Partial Public Class templateUltraChart
 
     Private Sub cmdCustomColors_Click(sender As Object, e As EventArgs) Handles cmdCustomColors.Click
         Try
-            Dim frm = New dlgColorSelector(True)
+            Using frm = New dlgColorSelector(True)
             ' The palette is replaced only when the dialog is confirmed with OK. Cancelling leaves
             ' the current colours in place.
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -319,6 +321,7 @@ Partial Public Class templateUltraChart
                 End With
 
             End If
+            End Using
         Catch ex As Exception
             msgDRABETRO(ex.Message)
         End Try

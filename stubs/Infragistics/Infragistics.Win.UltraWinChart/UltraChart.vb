@@ -118,13 +118,11 @@ Namespace Infragistics.Win.UltraWinChart
             End Using
         End Sub
 
-        ''' <summary>Writes the picture to the stream and sets the stream back to where the picture begins.</summary>
+        ''' <summary>Writes the picture to the stream, which is left at its end.</summary>
         Public Sub SaveTo(ByVal stream As Stream, ByVal format As ImageFormat)
-            Dim start As Long = If(stream.CanSeek, stream.Position, 0)
             Using bmp = ToBitmap()
                 bmp.Save(stream, format)
             End Using
-            If stream.CanSeek Then stream.Position = start
         End Sub
 
         Public Sub CopyToClipboard()
