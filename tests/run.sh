@@ -4,6 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build dranovo.sln -v q -clp:ErrorsOnly -nologo
 bash tests/printer.sh >/dev/null  # PDF printer (CUPS + cups-pdf) for the print tests
+mkdir -p "$HOME/Desktop"  # where Mono's file dialog turns when its last folder is gone; missing, it stops Save with a message
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all LANG=de_DE.UTF-8
 set +e
