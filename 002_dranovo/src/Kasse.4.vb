@@ -92,9 +92,9 @@ Partial Public Class Kasse
                     ' reduction is checked against the bookings from the first booking date on.
                     ' For example, going from 500 to 300 checks an amount of 200.
                     If (cdCashBox.Anfangsbestand - .UltraNumericEditor1.Value) > 0 Then
-                        Dim dababa = cdCashBox.FirstBookingDate
-                        If dababa.IsValid Then
-                            If cdCashBox.checkBestand(dababa.DateVal, cdCashBox.Anfangsbestand - .UltraNumericEditor1.Value) = DialogResult.OK Then
+                        Dim firstBooking = cdCashBox.FirstBookingDate
+                        If firstBooking.IsValid Then
+                            If cdCashBox.checkBestand(firstBooking.DateVal, cdCashBox.Anfangsbestand - .UltraNumericEditor1.Value) = DialogResult.OK Then
                                 cdCashBox.Anfangsbestand = .UltraNumericEditor1.Value
                                 ZusatzInfos(True, True, True)
                             End If

@@ -301,10 +301,10 @@ Public Class frmTextEditor
                         tbl = .Tables.GetItem(99)
 
                         'Maße anpassen
-                        Dim renaC As Integer() = {2750, 2000, 1500, _
+                        Dim columnWidths As Integer() = {2750, 2000, 1500, _
                                                   2000, 2000, 1500, 2000}
                         For ci As Integer = 1 To 7
-                            tbl.Columns.GetItem(ci).Width = renaC(ci - 1)
+                            tbl.Columns.GetItem(ci).Width = columnWidths(ci - 1)
                         Next
 
                         'Zellen Formatieren

@@ -112,11 +112,10 @@ Partial Public Class templateUltraChart
             If ChartIsValid Then
                 ' The stream is not closed, because an Image created by Image.FromStream needs its
                 ' stream for the image's whole lifetime.
-                Dim img As New System.IO.MemoryStream
-                UltraChart1.SaveTo(img, System.Drawing.Imaging.ImageFormat.Png)
-                img.Position = 0
-                Dim Vec = System.Drawing.Image.FromStream(img)
-                Return Vec
+                Dim pngStream As New System.IO.MemoryStream
+                UltraChart1.SaveTo(pngStream, System.Drawing.Imaging.ImageFormat.Png)
+                pngStream.Position = 0
+                Return System.Drawing.Image.FromStream(pngStream)
             End If
             Return Nothing
         Catch ex As Exception
