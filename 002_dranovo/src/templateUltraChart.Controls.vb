@@ -72,4 +72,57 @@ Partial Class templateUltraChart
     Friend WithEvents UltraButton32 As Infragistics.Win.Misc.UltraButton
     Friend WithEvents UltraButton33 As Infragistics.Win.Misc.UltraButton
 
+    Friend WithEvents UltraButton34 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton35 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton36 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton37 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton40 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton41 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton42 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraPanel3 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents UltraTrackTitelExtent As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents UltraButton51 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraPanel1 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabControl3 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl9 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTrackLabelLength As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraComboLegend As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraCheckTitleTOP As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdChartTitel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdReset3D As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTrackScale As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents UltraTrackPerspective As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents cmdRotZMinus As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRotBottom As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRotTop As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRotRight As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRotZPlus As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraOptionColor As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents cmdCustomColors As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents DrabetroColorPicker1 As drabetroColorPicker
+    Friend WithEvents UltraPanColorPicker As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents cmdRotLeft As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents UltraPanel2 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
 End Class
