@@ -215,8 +215,8 @@ Public Class StatisticParameter
     Public Function TypeDataToString() As String
         Try
             ' Order must match TypeCashBoxData, since iData indexes this array.
-            Dim sStringS() As String = {"Einnahmen", "Ausgaben", "Saldo"}
-            Return sStringS(iData)
+            Dim captions() As String = {"Einnahmen", "Ausgaben", "Saldo"}
+            Return captions(iData)
         Catch ex As Exception
             Return "-Fehler-"
         End Try

@@ -510,17 +510,17 @@ Partial Public Class drabetroDateRangeEditor
 
     Private Sub setAppearanceRangeLabels()
         Try
-            Dim nAl As Infragistics.Win.HAlign = HAlign.Left
+            Dim alignment As Infragistics.Win.HAlign = HAlign.Left
 
-            If typZR = TypeDateRange.rollJahr Then nAl = HAlign.Center
+            If typZR = TypeDateRange.rollJahr Then alignment = HAlign.Center
 
-            r0.Appearance.TextHAlign = nAl
-            r1.Appearance.TextHAlign = nAl
-            r2.Appearance.TextHAlign = nAl
-            r3.Appearance.TextHAlign = nAl
-            r4.Appearance.TextHAlign = nAl
-            r5.Appearance.TextHAlign = nAl
-            r6.Appearance.TextHAlign = nAl
+            r0.Appearance.TextHAlign = alignment
+            r1.Appearance.TextHAlign = alignment
+            r2.Appearance.TextHAlign = alignment
+            r3.Appearance.TextHAlign = alignment
+            r4.Appearance.TextHAlign = alignment
+            r5.Appearance.TextHAlign = alignment
+            r6.Appearance.TextHAlign = alignment
 
         Catch ex As Exception
             msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, Nothing)
