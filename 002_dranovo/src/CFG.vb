@@ -458,8 +458,7 @@ Module CFG
                     TBL = dv.ToTable
                 End If
                 User.TBL = TBL
-                Dim editorBytes As Byte() = getConfigBinary(typConfiguration.TextEditor)
-                If Not IsNothing(editorBytes) Then User.TextEditorParameter = New CFG.clsConfiguration.TextEditorUserParameter(editorBytes)
+                User.TextEditorParameter = User.MyTextEditorParameter
             Catch ex As Exception
                 msgDRABETRO(ex.Message)
             End Try
@@ -784,7 +783,7 @@ Module CFG
             End Set
         End Property
 
-        Private Property MyTextEditorParameter() As CFG.clsConfiguration.TextEditorUserParameter
+        Friend Property MyTextEditorParameter() As CFG.clsConfiguration.TextEditorUserParameter
             Get
                 Try
                     Dim typeNumber As Integer = typConfiguration.TextEditor
