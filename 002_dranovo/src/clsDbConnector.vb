@@ -338,8 +338,8 @@ Public Class clsDbConnector
             Dim di As New IO.DirectoryInfo(BackupDir)
             If di.Exists Then
                 Dim db As New clsDataOperator
-                db.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] TO DISK = '" & Replace(BackupDir & "\" & Me.ServerDatenbank & ".bak", "'", "''") & "'  WITH INIT", True)
-                STG.AddFileAccess(BackupDir & "\" & Me.ServerDatenbank & ".bak", "Jeder", FileSystemRights.FullControl)
+                If Not db.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] TO DISK = '" & Replace(BackupDir & "\" & Me.ServerDatenbank & ".bak", "'", "''") & "'  WITH INIT", True) Then Return False
+                STG.AddFileAccess(BackupDir & "\" & Me.ServerDatenbank & ".bak", Environment.UserDomainName & "\" & Environment.UserName, FileSystemRights.FullControl)
                 Return True
             Else
                 Call msgDRABETRO("Das Sicherungsverzeichnis konnte nicht gefunden werden.", MsgBoxStyle.Exclamation, "SQL-Server Datensicherung")
@@ -358,8 +358,7 @@ Public Class clsDbConnector
             If fi.Exists Then
                 Dim db As New clsDataOperator
                 db.executeCommand("ALTER DATABASE [" & Replace(Me.ServerDatenbank, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-                db.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, NORECOVERY", True)
-                Return True
+                Return db.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
             Else
                 Call msgDRABETRO("Die Sicherungsdatei konnte nicht gefunden werden.", MsgBoxStyle.Exclamation, "SQL-Server Datensicherung")
                 Return False
@@ -376,8 +375,7 @@ Public Class clsDbConnector
             If fi.Exists Then
                 Dim db As New clsDataOperator
                 db.executeCommand("ALTER DATABASE [" & Replace(DataBaseName, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-                db.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, NORECOVERY", True)
-                Return True
+                Return db.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
             Else
                 Call msgDRABETRO("Die Datenbankdatei konnte nicht gefunden werden.", MsgBoxStyle.Exclamation, "SQL-Server Datenbank wiederherstellen")
                 Return False

@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft SQL Server (stubs/SqlServer): the database side. Runs each T-SQL statement on SQLite
 ' (Mono.Data.Sqlite from Debian's Mono), keeps @@IDENTITY, FMTONLY and NO_BROWSETABLE per session, and does
-' DBCC CHECKIDENT and BACKUP/RESTORE DATABASE as copies of the database file. Every result comes from SQLite.
+' DBCC CHECKIDENT and BACKUP/RESTORE DATABASE as copies of the database file; a restore WITH NORECOVERY leaves the
+' database restoring, refusing every statement but RESTORE, as the server does. Every result comes from SQLite.
 Imports System.Globalization
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -49,6 +50,7 @@ Public Class SqlEngine
     Private Con As SqliteConnection
     Private ReadOnly Gate As New Object
     Private ReadOnly Tr As New TSql
+    Private Restoring As Boolean
     Private Shared ReadOnly IsoDate As New Regex("^\d{4}-\d{2}-\d{2} \d{2}:\d{2}:\d{2}(\.\d+)?$")
 
     Public Sub New(dbFile As String, schemaScript As String)
@@ -109,6 +111,7 @@ Public Class SqlEngine
     Private Function Run(t As List(Of Tok), params As Dictionary(Of String, Object), s As Session) As StatementResult
         Dim first = t(0).Text.ToLowerInvariant
         If s.FmtOnly AndAlso first <> "select" AndAlso first <> "set" Then Return Nothing
+        If Restoring AndAlso first <> "restore" Then Throw New SqlError("Database cannot be opened. It is in the middle of a restore.", 927)
         If Tr.TextColumns Is Nothing Then LoadTextColumns()
         Tr.IdentityText = If(IsDBNull(s.Identity), "NULL", CLng(s.Identity).ToString(CultureInfo.InvariantCulture))
         Select Case first
@@ -374,7 +377,8 @@ Public Class SqlEngine
         File.Copy(DbFile, target, True)
     End Sub
 
-    ''' <summary>RESTORE DATABASE [x] FROM DISK = 'file': the backup copy replaces the database file.</summary>
+    ''' <summary>RESTORE DATABASE [x] FROM DISK = 'file': the backup copy replaces the database file. WITH NORECOVERY
+    ''' leaves the database restoring.</summary>
     Private Sub Restore(t As List(Of Tok))
         Dim source = DiskPath(t)
         If Not File.Exists(source) Then
@@ -387,6 +391,7 @@ Public Class SqlEngine
         If Text.Encoding.ASCII.GetString(head, 0, 15) <> "SQLite format 3" Then
             Throw New SqlError("The media family on device '" & source & "' is incorrectly formed. SQL Server cannot process this media family.", 3241)
         End If
+        Restoring = t.Any(Function(x) x.IsWord("norecovery"))
         Con.Dispose()
         Try
             File.Copy(source, DbFile, True)

@@ -80,6 +80,11 @@ Public Class DataTests
             Assert.True(CFG.Client.MainDB.RestoreSQLDatabase(dir))
             Assert.Equal(1L, STG.cdCashBox.CashBoxRowsCount(1))
             Assert.False(CFG.Client.MainDB.RestoreSQLDatabase(Path.Combine(db.DataDirectory, "fehlt")))
+            ' The backup dialog's restore: a chosen file that is no backup fails, and the database stays usable.
+            Dim notABackup As String = Path.Combine(db.DataDirectory, "konten.bak")
+            File.WriteAllText(notABackup, "keine Sicherung")
+            Assert.False(CFG.Client.MainDB.RestoreSQLDatabase(CFG.Client.MainDB.ServerDatenbank, notABackup))
+            Assert.Equal(1L, STG.cdCashBox.CashBoxRowsCount(1))
         End Using
     End Sub
 
