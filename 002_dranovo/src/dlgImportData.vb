@@ -135,13 +135,12 @@ Public Class dlgImportData
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             'Löschen wenn gewünscht
             If Me.UltraOptionResetData.Visible = True Then
-                ' True is the "Vorhandene Daten ersetzen" item, checked by default. The delete
-                ' runs before any source row is read.
+                ' True is the "Vorhandene Daten ersetzen" item, checked by default. The accounts
+                ' are only marked as deleted here; they go with the save after the last row.
                 If Me.UltraOptionResetData.Value = True Then
-                    With STG.cdCashBox
-                        .executeCommand("delete from StmKasseSK", True)
-                        .RefreshAcountData()
-                    End With
+                    For Each account As DataRow In STG.cdCashBox.Tables.StmKasseSK.Table.Select()
+                        account.Delete()
+                    Next
                 End If
             End If
             ' Row 0 of the worksheet is the header and is never imported.
@@ -160,9 +159,6 @@ Public Class dlgImportData
                     row("aktiv") = GetYesNo(ExcelWorksheet.Rows(rowCounter).Cells(4))
                     row("keyauto") = GetYesNo(ExcelWorksheet.Rows(rowCounter).Cells(5))
                     STG.cdCashBox.Tables.StmKasseSK.Table.Rows.Add(row)
-                    ' Each row is saved on its own. If a later row throws, the rows saved so far
-                    ' stay in the table and no finish count is shown.
-                    STG.cdCashBox.Tables.StmKasseSK.Save()
                     rowCounter += 1
                 Loop
                 ' After the loop, rowCounter is the index of the first empty row. With the header
@@ -182,15 +178,18 @@ Public Class dlgImportData
                         ' GetYesNo returns for yes.
                         row("aktiv") = -1
                         STG.cdCashBox.Tables.StmKasseSK.Table.Rows.Add(row)
-                        STG.cdCashBox.Tables.StmKasseSK.Save()
                     Next rowCounter
                 End With
             End If
+            ' All rows are saved together. If a row throws, the changes are undone: nothing is
+            ' deleted or stored, and no finish count is shown.
+            STG.cdCashBox.Tables.StmKasseSK.Save()
             Me.LabelFinish.Text = "Der Datenimport ist abgeschlossen." & Chr(13) & Chr(10) & rowCounter.ToString & " Zeilen wurden importiert."
             Me.UltraTabControl1.Tabs("finish").Selected = True
             Me.LabelAction.Visible = False
             Windows.Forms.Cursor.Current = Cursors.Default
         Catch ex As Exception
+            STG.cdCashBox.Tables.StmKasseSK.Table.RejectChanges()
             Windows.Forms.Cursor.Current = Cursors.Default
             msgDRABETRO(ex.Message)
         End Try

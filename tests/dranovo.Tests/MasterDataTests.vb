@@ -196,6 +196,27 @@ Public Class MasterDataTests
             ImportSkr(True)
             Assert.Equal(count, CInt(Stored("select count(*) from StmKasseSK")))
             Assert.Equal(count, grid.Rows.Count)
+
+            ' A sheet whose second account has no description stops the replacing import at that row: the
+            ' accounts that were there stay, and none of the sheet's is stored.
+            Dim book As New Infragistics.Documents.Excel.Workbook
+            Dim sheet = book.Worksheets.Add("Konten")
+            For Each c In {({0, 0, "Klasse"}), ({0, 1, "Konto"}), ({0, 2, "Bezeichnung"}), ({1, 0, "4"}), ({1, 1, "4711"}), ({1, 2, "Porto"}), ({2, 0, "4"}), ({2, 1, "4712"})}
+                sheet.Rows(CInt(c(0))).Cells(CInt(c(1))).Value = c(2)
+            Next
+            Dim file As String = Path.Combine(db.DataDirectory, "konten.xls")
+            book.Save(file)
+            MessageBoxAnswerer.OnDialog(Of dlgImportData)(Sub(d)
+                                                              db.Answerer.FileName = file
+                                                              MessageBoxAnswerer.Click(d.cmdOpen)
+                                                              d.UltraOptionResetData.Value = True
+                                                              MessageBoxAnswerer.Click(d.cmdOpen)
+                                                              d.Close()
+                                                          End Sub)
+            MessageBoxAnswerer.ClickTool(STG.MasterData, "Import")
+            Assert.Equal(count, CInt(Stored("select count(*) from StmKasseSK")))
+            Assert.Equal(0, CInt(Stored("select count(*) from StmKasseSK where Konto='4711'")))
+            Assert.Equal(count, grid.Rows.Count)
             CloseAll()
         End Using
     End Sub
