@@ -228,8 +228,7 @@ Public Module DataBaseUpdate
     End Sub
     Private Function ExecuteUpdate1(e As clsDataOperator) As Boolean
         Try
-            If Not e.executeCommand("alter table vzcbx add idate date null", True) Then Return False
-            Return True
+            Return e.executeCommand("alter table vzcbx add idate date null", True)
         Catch ex As Exception
             msgDRABETRO(ex.Message, , "Datenbankupdate 1.0")
             Return False
@@ -238,8 +237,7 @@ Public Module DataBaseUpdate
     End Function
     Private Function ExecuteUpdate2(e As clsDataOperator) As Boolean
         Try
-            If Not e.executeCommand("alter table TemplateKasse add mcode varchar(20) with compression null", True) Then Return False
-            Return True
+            Return e.executeCommand("alter table TemplateKasse add mcode varchar(20) with compression null", True)
         Catch ex As Exception
             msgDRABETRO(ex.Message, , "Datenbankupdate 1.1")
             Return False
