@@ -413,7 +413,7 @@ Partial Public Class drabetroDateRangeEditor
                 ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                     ' The end is set to 23:59:59 so rows with a time on the last day still fall
                     ' inside BETWEEN.
-                    strReturn = strFeld & " between '" & tmpspan.DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & New Date(tmpspan.DatumBis.Year, tmpspan.DatumBis.Month, tmpspan.DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
+                    strReturn = strFeld & " between '" & modMainFunctions.DateToServerDataExpression(tmpspan.DatumVon) & "' and '" & modMainFunctions.DateToServerDataExpression(New Date(tmpspan.DatumBis.Year, tmpspan.DatumBis.Month, tmpspan.DatumBis.Day, 23, 59, 59)) & "' "
                 End If
             End If
 

@@ -182,7 +182,7 @@ Partial Public Class drabetroDateRangeEditor
                     ElseIf .DBSystem = typDatenbank.MSSQL Then
                         ' The Date values are written as yyyy-MM-ddTHH:mm:ss, which the server reads the
                         ' same way under any language setting. If DBSystem matches none of the branches, the filter stays "".
-                        strFilter = String.Concat(strFeld, " between '", Me.DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture), "' and '", New Date(Me.DatumBis.Year, Me.DatumBis.Month, Me.DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture), "' ")
+                        strFilter = String.Concat(strFeld, " between '", modMainFunctions.DateToServerDataExpression(Me.DatumVon), "' and '", modMainFunctions.DateToServerDataExpression(New Date(Me.DatumBis.Year, Me.DatumBis.Month, Me.DatumBis.Day, 23, 59, 59)), "' ")
                     ElseIf .DBSystem = typDatenbank.MySQL Then
                         strFilter = strFeld & " between '" & Format(Me.DatumVon, "yyyy-MM-dd") & "' and '" & Format(Me.DatumBis, "yyyy-MM-dd") & " 23:59:59'"
                     End If
@@ -203,7 +203,7 @@ Partial Public Class drabetroDateRangeEditor
                         ' end field is on or before the end of DatumBis.
                         strFilter = vonFeld & " >=#" & convertDatumAccess(Me.DatumVon) & "# and " & bisFeld & " <=#" & convertDatumAccess(Me.DatumBis) & " 23:59:59#"
                     ElseIf .DBSystem = typDatenbank.MSSQL Then
-                        strFilter = String.Concat(vonFeld, " >= '", Me.DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture), "' and ", bisFeld, "<='", New Date(Me.DatumBis.Year, Me.DatumBis.Month, Me.DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture), "'")
+                        strFilter = String.Concat(vonFeld, " >= '", modMainFunctions.DateToServerDataExpression(Me.DatumVon), "' and ", bisFeld, "<='", modMainFunctions.DateToServerDataExpression(New Date(Me.DatumBis.Year, Me.DatumBis.Month, Me.DatumBis.Day, 23, 59, 59)), "'")
                     ElseIf .DBSystem = typDatenbank.MySQL Then
                         strFilter = vonFeld & " >='" & Format(Me.DatumVon, "yyyy-MM-dd") & "' and " & bisFeld & " <= '" & Format(Me.DatumBis, "yyyy-MM-dd") & " 23:59:59'"
                     End If

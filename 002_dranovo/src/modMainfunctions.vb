@@ -36,6 +36,19 @@ Partial Module modMainFunctions
     End Function
 
     ''' <summary>
+    ''' Datum für '...' in SQL-Server-SQL: yyyy-MM-ddTHH:mm:ss, das der Server unter jeder
+    ''' Spracheinstellung gleich liest. Beispiel: 5. März 2024, 14:30 Uhr ergibt "2024-03-05T14:30:00".
+    ''' </summary>
+    Public Function DateToServerDataExpression(ByVal Datum As Date) As String
+        Try
+            Return Datum.ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        Catch ex As Exception
+            msgDRABETRO(ex.Message, MsgBoxStyle.OkOnly, "Datumsumwandlung")
+            Return ""
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Name der Buchungstabelle eines Kassenbuchs: Kassenbuch 1 ist "Kasse", jedes weitere
     ''' "Kasse" und seine Nummer, z.B. "Kasse2".
     ''' </summary>

@@ -30,7 +30,7 @@ Public Module SQLStrings
                          VorDatum.Month.ToString() & "/" & VorDatum.Day.ToString() & "/" & VorDatum.Year.ToString() & "#"
         ElseIf Client.MainDB.DBSystem = typDatenbank.MSSQL Then
             BestandSQL = "select (sum(Einnahme) - sum(Ausgabe)) as Betrag " &
-                         "from " & STG.cdCashBox.SelectedCashBoxTableName & " where Datum" & "<" & "'" & VorDatum.ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
+                         "from " & STG.cdCashBox.SelectedCashBoxTableName & " where Datum" & "<" & "'" & modMainFunctions.DateToServerDataExpression(VorDatum) & "'"
 
         ElseIf Client.MainDB.DBSystem = typDatenbank.MySQL Then
             BestandSQL = "select (sum(Einnahme) - sum(Ausgabe)) as Betrag " &
@@ -46,7 +46,7 @@ Public Module SQLStrings
             TageSQL = "select Datum from " & STG.cdCashBox.SelectedCashBoxTableName & " where Datum" & ">=" & "#" &
                       modMainFunctions.DateToSystemDataExpression(AbDatum) & "#" & " group by Datum"
         ElseIf Client.MainDB.DBSystem = typDatenbank.MSSQL Then
-            TageSQL = "select Datum from " & STG.cdCashBox.SelectedCashBoxTableName & " where Datum" & ">=" & "'" & AbDatum.ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'" & " group by Datum"
+            TageSQL = "select Datum from " & STG.cdCashBox.SelectedCashBoxTableName & " where Datum" & ">=" & "'" & modMainFunctions.DateToServerDataExpression(AbDatum) & "'" & " group by Datum"
         ElseIf Client.MainDB.DBSystem = typDatenbank.MySQL Then
             TageSQL = "select Datum from " & STG.cdCashBox.SelectedCashBoxTableName & " where Datum" & ">=" & Format(AbDatum, "yyyy-MM-dd") & " group by Datum"
         End If
